@@ -1,5 +1,7 @@
 using Newtonsoft.Json;
 using Newtonsoft.Json.Serialization;
+using Newtonsoft.Json.Linq;
+using System.Collections;
 using System.Collections.Generic;
 using System.Linq;
 using System;
@@ -18,6 +20,26 @@ namespace CALDERIX.Fishbowl.Client.Clients
         public static T Deserialize<T>(string json)
         {
             return JsonConvert.DeserializeObject<T>(json);
+        }
+
+        /// <summary>
+        /// Reads the reply message named after T (e.g. "LoginRs") from the FbiMsgsRs of a raw
+        /// reply; default(T) when the reply holds no message of that name.
+        /// </summary>
+        public static T DeserialiseResponse<T>(string json, bool ignore_errors)
+        {
+            var rs = JObject.Parse(json)["FbiJson"]?["FbiMsgsRs"]?[typeof(T).Name];
+            if (rs == null || rs.Type == JTokenType.Null) return default(T);
+
+            var serializer = JsonSerializer.Create(new JsonSerializerSettings()
+            {
+                Converters = { new ListAndObjectConverter() },
+                Error = (ser, err) =>
+                {
+                    err.ErrorContext.Handled = ignore_errors;
+                }
+            });
+            return rs.ToObject<T>(serializer);
         }
 
         /// <summary>
@@ -67,6 +89,24 @@ namespace CALDERIX.Fishbowl.Client.Clients
                 if (list_type.IsClass && !list_type.Namespace.Contains("System")) return true;
             }
             return false;
+        }
+
+        /// <summary>
+        /// The server sends a single object where a list holds one entry, so either form is read
+        /// into the list.
+        /// </summary>
+        public override object ReadJson(JsonReader reader, Type objectType, object existingValue, JsonSerializer serializer)
+        {
+            var token = JToken.Load(reader);
+            if (token.Type == JTokenType.Null) return null;
+
+            var list = (IList)Activator.CreateInstance(objectType);
+            var item_type = objectType.GenericTypeArguments.First();
+            foreach (var item in token is JArray ? token.Children().ToArray() : new[] { token })
+            {
+                list.Add(item.ToObject(item_type, serializer));
+            }
+            return list;
         }
 
         public override void WriteJson(JsonWriter writer, object value, JsonSerializer serializer)

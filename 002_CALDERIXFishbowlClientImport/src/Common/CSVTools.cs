@@ -27,7 +27,7 @@ namespace CALDERIX.Fishbowl.Client.Import.Common
         /// Each value is quoted, with quote marks doubled inside it. A key that is missing adds an
         /// empty field, so columns keep their positions.
         /// </summary>
-        public static string AppendCustomFieldValues(List<string> keys, Dictionary<string, object> customFields)
+        public static string AppendCustomFieldValues(this List<string> keys, Dictionary<string, object> customFields)
         {
             var SBuilder = new StringBuilder();
             foreach (var key in keys)
@@ -79,7 +79,7 @@ namespace CALDERIX.Fishbowl.Client.Import.Common
         /// Splits on CRLF only if the text holds both \r and \n anywhere. Otherwise it splits on
         /// \n. Whitespace-only lines are dropped.
         /// </summary>
-        public static Rows ToRows(string csv_string)
+        public static Rows ToRows(this string csv_string)
         {
             var rows = new Rows();
             string[] list;
