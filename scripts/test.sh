@@ -1,9 +1,13 @@
 #!/usr/bin/env bash
-# Builds every part and runs every test project under Mono with the xunit console runner.
+# Builds every part, starts the stand-ins (stubs/start.sh) and runs every test project under Mono
+# with the xunit console runner; the forms' tests run under Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 
 dotnet build RalbeTix.sln -nologo -v q
+
+stubs/start.sh
+trap stubs/stop.sh EXIT
 
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
