@@ -141,6 +141,11 @@ Public Class FishbowlAPI
         End Get
     End Property
 
+    Public Enum FishbowlConnection
+        Firebird = 0
+        MySql = 1
+    End Enum
+
     Public Enum AddressType
         Billing
         Delivery

@@ -168,6 +168,8 @@ Partial Public Class frmImport
     Private Sub ExitToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         ' Set before Application.Exit, so it is already True while forms close.
         allowExit = True
+        ' Under Mono a tray icon left for the finalizer can crash the exit after a balloon tip.
+        NotifyIcon1.Dispose()
         Application.Exit()
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class frmImport
     Private Function DoesMySQLTableExist(table As String) As Boolean
         Dim myFishbowlAPI As New FishbowlAPI
         myFishbowlAPI.LoadAllCredentialsFromSettings()
-        If myFishbowlAPI.FishbowlConnectionType = FishbowlConnectionTypes.Firebird Then
+        If myFishbowlAPI.FishbowlConnectionType = FishbowlAPI.FishbowlConnection.Firebird Then
             Return False
         Else
             myFishbowlAPI.OpenConnection()
@@ -283,7 +283,7 @@ Partial Public Class frmImport
         itemStockHistory.Quantity = difference
         itemStockHistory.CompanyID = MyWebService.CompanyID
         itemStockHistory.ModifiedUserID = MyWebService.UserID
-        itemStockHistory.Status = Status.Active
+        itemStockHistory.Status = ws.Status.Active
         MyWebService.PelleNia.InsertItemStockHistory(itemStockHistory)
         MyWebService.Reload()
     End Sub

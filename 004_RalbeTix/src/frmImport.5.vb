@@ -224,10 +224,10 @@ Partial Public Class frmImport
 
         Dim deletedLocations = ItemLocations.Where(Function(l) l.Status = 1).ToList()
 
-        For Each location In deletedLocations
-            Dim PelleNiaLocationId = location.LocationID
+        For Each location As ws.ItemLocation In deletedLocations
+            Dim PelleNiaLocationId = location.ID
             'could probably get the items in each location individually, but this seems easier so that duplicate products can appear in other locations.
-            Dim ItemsInLocation As List(Of ws.Item) = MyWebService.PelleNia.GetItems().Where(Function(i) i.Remote_Location = PelleNiaLocationId And i.Status = 0).ToList()
+            Dim ItemsInLocation As List(Of ws.Item) = MyWebService.PelleNia.GetItems().Where(Function(i) i.ItemLocationID = PelleNiaLocationId And i.Status = 0).ToList()
             If ItemsInLocation.Count > 0 Then
                 For Each item In ItemsInLocation
                     item.Status = 1

@@ -307,7 +307,7 @@ Partial Public Class frmImport
         Try
             ' The password is sent hashed. Any failure here is reported as having no Internet
             ' connection.
-            MyWebService = New WebService(My.Settings.WebServiceUsername, GetHashOfString(My.Settings.WebServicePassword))
+            MyWebService = New WebService(My.Settings.WebServiceUsername, GetHashOfString(decryptString(My.Settings.WebServicePassword)))
         Catch ex As Exception
             MsgBox("You must connect to the Internet in order to use the PelleNia integration.", MsgBoxStyle.Critical, "PelleNia")
             BailOut = True
@@ -378,7 +378,8 @@ Partial Public Class frmImport
         If BailOut = True Then
             ' This is set first so that FormClosing does not cancel the close.
             allowExit = True
-            Me.Close()
+            ' Mono's WinForms fails on Close inside Load, so the close is queued until Load returns.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
     End Sub
 

@@ -194,7 +194,7 @@ Partial Public Class frmSettings
         End If
         chkUploadInvoices_CheckedChanged(Nothing, Nothing)
 
-        chkRemoveCustomers.Checked = My.Settings.DeleteJobSyncCustomersNoRemoteCode
+        chkRemoveCustomers.Checked = My.Settings.DeleteLanriViaCustomersNoRemoteCode
 
         chkSkipLocationStock.Checked = My.Settings.SkipItemsNotInLocations
 

@@ -112,7 +112,7 @@ Partial Public Class frmSettings
                         newLocation.Remote_Code = lItem.Text2
                         newLocation.Status = 0
 
-                        MyWebService.PelleNia.InsertItemLocation(newLocation)
+                        lItem.ID = MyWebService.PelleNia.InsertItemLocation(newLocation)
                     Else
                         Dim existingLocation As ws.ItemLocation = allLocations.Where(Function(itm) itm.ID = lItem.ID).FirstOrDefault
 
@@ -309,7 +309,7 @@ Partial Public Class frmSettings
                 My.Settings.UploadInvoices = #12:00:00 AM#
             End If
 
-            My.Settings.DeleteJobSyncCustomersNoRemoteCode = chkRemoveCustomers.Checked
+            My.Settings.DeleteLanriViaCustomersNoRemoteCode = chkRemoveCustomers.Checked
             My.Settings.SkipItemsNotInLocations = chkSkipLocationStock.Checked
             My.Settings.UseCustomerParentAddress = optCustomerParentAddress.Checked
             My.Settings.SkipItemDiscounts = chkSkipItemDiscounts.Checked
@@ -326,22 +326,7 @@ Partial Public Class frmSettings
             ' Debug mode is switched off on every save.
             My.Settings.DebugMode = False
 
-            Dim strSettings As String = ""
-
-            ' Any setting whose name contains "Pass" or "Pw", in any case, is written as
-            ' asterisks. This covers WebServicePassword, FishbowlPass and MySQLPw. Other values
-            ' are logged as text, with Nothing logged as empty.
-            For Each setting As SettingsProperty In My.Settings.Properties
-                If setting.Name.IndexOf("Pass", StringComparison.OrdinalIgnoreCase) >= 0 OrElse setting.Name.IndexOf("Pw", StringComparison.OrdinalIgnoreCase) >= 0 Then
-                    strSettings &= setting.Name & " = ********" & vbNewLine
-                Else
-                    strSettings &= setting.Name & " = " & If(My.Settings.Item(setting.Name), "").ToString & vbNewLine
-                End If
-            Next
-
-            ' The log call is not awaited, and it is sent before Save. It records the in-memory
-            ' values that are about to be saved.
-            MyWebService.PelleNia.InsertLogAsync("Integration Settings", strSettings, My.Computer.Name, MyWebService.UserID)
+            LogSettings()
 
             My.Settings.Save()
 
@@ -350,6 +335,29 @@ Partial Public Class frmSettings
             Return False
         End If
     End Function
+
+    ''' <summary>
+    ''' Sends the settings about to be saved to the web service log, passwords masked. The setup
+    ''' wizard logs its save the same way.
+    ''' </summary>
+    Friend Shared Sub LogSettings()
+        Dim strSettings As String = ""
+
+        ' Any setting whose name contains "Pass" or "Pw", in any case, is written as
+        ' asterisks. This covers WebServicePassword, FishbowlPass and MySQLPw. Other values
+        ' are logged as text, with Nothing logged as empty.
+        For Each setting As SettingsProperty In My.Settings.Properties
+            If setting.Name.IndexOf("Pass", StringComparison.OrdinalIgnoreCase) >= 0 OrElse setting.Name.IndexOf("Pw", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                strSettings &= setting.Name & " = ********" & vbNewLine
+            Else
+                strSettings &= setting.Name & " = " & If(My.Settings.Item(setting.Name), "").ToString & vbNewLine
+            End If
+        Next
+
+        ' The log call is not awaited, and it is sent before Save. It records the in-memory
+        ' values that are about to be saved.
+        MyWebService.PelleNia.InsertLogAsync("Integration Settings", strSettings, My.Computer.Name, MyWebService.UserID)
+    End Sub
 
     ''' <summary>
     ''' Credentials are reloaded only after a successful save. On failure the dialog stays open.
@@ -363,7 +371,7 @@ Partial Public Class frmSettings
         End If
     End Sub
 
-    Private Sub chkSchedule_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkSchedule_CheckedChanged(sender As Object, e As EventArgs) Handles chkFullScheduler.CheckedChanged, chkJobsScheduler.CheckedChanged
 
         pnlFullScheduler.Enabled = chkFullScheduler.Checked
         pnlJobsScheduler.Enabled = chkJobsScheduler.Checked
@@ -485,11 +493,11 @@ Partial Public Class frmSettings
         numForceItemPriceUnder.Enabled = chkForceItemPriceUnder.Checked
     End Sub
 
-    Private Sub chkUploadInvoices_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkUploadInvoices_CheckedChanged(sender As Object, e As EventArgs) Handles chkUploadInvoices.CheckedChanged
         dtUploadInvoices.Enabled = chkUploadInvoices.Checked
     End Sub
 
-    Private Sub rbFDB_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbFDB_CheckedChanged(sender As Object, e As EventArgs) Handles rbFDB.CheckedChanged, rbMySQL.CheckedChanged
         pnlFDB.Visible = rbFDB.Checked
         pnlMySQL.Visible = rbMySQL.Checked
     End Sub

@@ -142,7 +142,7 @@ Namespace ws
         
         <System.Web.Services.Protocols.SoapHeaderAttribute("AuthenticationValue"),  _
          System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.lanrivia.com.au/GetAddressesForSync", RequestNamespace:="http://www.lanrivia.com.au/", ResponseNamespace:="http://www.lanrivia.com.au/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function GetAddressesForSync(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal excludeList() As Integer, ByVal canSeeJsUserIdsCustomers As String, ByVal lastSync As Date) As Address()
+        Public Function GetAddressesForSync(ByVal excludeList() As Integer, ByVal canSeeJsUserIdsCustomers As String, ByVal lastSync As Date) As Address()
             ' lastSync is written as an xs:dateTime, and its Kind decides the suffix: Utc gets Z,
             ' Local gets an offset, Unspecified gets none. Values with the same clock time but
             ' different Kind can therefore mean different instants to the service.
@@ -204,7 +204,7 @@ Namespace ws
         
         <System.Web.Services.Protocols.SoapHeaderAttribute("AuthenticationValue"),  _
          System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.lanrivia.com.au/GetFreightForSync", RequestNamespace:="http://www.lanrivia.com.au/", ResponseNamespace:="http://www.lanrivia.com.au/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function GetFreightForSync(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal excludeList() As Integer, ByVal lastSync As Date) As Freight()
+        Public Function GetFreightForSync(ByVal excludeList() As Integer, ByVal lastSync As Date) As Freight()
             ' The same Kind rule for lastSync applies as in GetAddressesForSync. Pass the same
             ' kind of Date on every sync so the comparison on the service side stays consistent.
             Dim results() As Object = Me.Invoke("GetFreightForSync", New Object() {excludeList, lastSync})
@@ -332,7 +332,7 @@ Namespace ws
         
         <System.Web.Services.Protocols.SoapHeaderAttribute("AuthenticationValue"),  _
          System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.lanrivia.com.au/GetItemCategoriesForSync", RequestNamespace:="http://www.lanrivia.com.au/", ResponseNamespace:="http://www.lanrivia.com.au/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function GetItemCategoriesForSync(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal excludeList() As Integer, ByVal lastSync As Date) As ItemCategory()
+        Public Function GetItemCategoriesForSync(ByVal excludeList() As Integer, ByVal lastSync As Date) As ItemCategory()
             Dim results() As Object = Me.Invoke("GetItemCategoriesForSync", New Object() {excludeList, lastSync})
             Return CType(results(0),ItemCategory())
         End Function

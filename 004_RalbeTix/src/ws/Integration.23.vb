@@ -9,7 +9,7 @@ Namespace ws
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
         '''<remarks/>
-        Public Sub GetAlternateSalesUnitsForItemsAsync(ByVal userState As Object)
+        Public Overloads Sub GetAlternateSalesUnitsForItemsAsync(ByVal userState As Object)
             ' The completion delegate is built on first use and then kept in a field, so every
             ' later call of this operation reuses the same callback instead of allocating a new
             ' one.
