@@ -6,3 +6,4 @@ for pid in "$STUBS_DIR"/*.pid; do
   [ -f "$pid" ] && kill "$(cat "$pid")" 2>/dev/null; rm -f "$pid"
 done
 "$here/fishbowl-db/stop.sh" >/dev/null
+"$here/fishbowl-fdb/stop.sh" >/dev/null

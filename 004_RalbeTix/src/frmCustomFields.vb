@@ -89,10 +89,11 @@ Public Class frmCustomFields
                             Case RalbeTix.ws.Data_Types.Bit
                                 CBX.DataSource = GetFishbowlFields("6", CustomFieldTable)
                         End Select
-                        ' These names must match the columns built in GetFishbowlFields, so the
-                        ' cell Value holds the Fishbowl field ID and not its name.
+                        ' These names must match the columns built in GetFishbowlFields. The cell
+                        ' Value holds the Fishbowl field's name, since Mono's combo cell shows and
+                        ' returns its Value as it is; Save maps the name back to the ID.
                         CBX.DisplayMember = "Name"
-                        CBX.ValueMember = "ID"
+                        CBX.ValueMember = "Name"
 
                         ''Add to the datagridview
                         DG.Rows.Add(row)
@@ -255,8 +256,10 @@ Public Class frmCustomFields
             If dict.ContainsKey(row.Cells(0).Tag) Then
                 Dim CustomFieldSelected As Integer = dict(row.Cells(0).Tag)
 
-                ''Set the value of the combobox
-                DirectCast(row.Cells(1), DataGridViewComboBoxCell).Value = CustomFieldSelected
+                ''Set the value of the combobox to the saved field's name
+                Dim cell As DataGridViewComboBoxCell = DirectCast(row.Cells(1), DataGridViewComboBoxCell)
+                Dim found As DataRow() = DirectCast(cell.DataSource, DataTable).Select("ID = " & CustomFieldSelected)
+                If found.Length > 0 Then cell.Value = found(0)("Name")
             End If
         Next
     End Sub
@@ -275,10 +278,10 @@ Public Class frmCustomFields
             ''We use the CustomFieldID as the primary identifier because we are only storing the
             ''ID and not the mapped value - reason being is that if the user changes the descriptive
             ''field name, we would then have a mismatched custom field and would no longer sync
-            If cbx.Value IsNot Nothing AndAlso cbx.Value <> -1 Then
+            If cbx.Value IsNot Nothing AndAlso FishbowlFieldID(cbx) <> -1 Then
                 ' Written as "websiteID,fishbowlID", the format GetCustomFieldMappingDictionary
                 ' splits on.
-                newMap.Add(row.Cells(0).Tag & "," & cbx.Value)
+                newMap.Add(row.Cells(0).Tag & "," & FishbowlFieldID(cbx))
             End If
         Next
 
@@ -295,6 +298,15 @@ Public Class frmCustomFields
         ''Once you've saved, exit the form
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub
+    ''' <summary>
+    ''' The ID of the Fishbowl field that a combo cell holds by name; -1 for the blank choice.
+    ''' </summary>
+    Private Function FishbowlFieldID(ByVal cbx As DataGridViewComboBoxCell) As Integer
+        For Each fishbowlField As DataRow In DirectCast(cbx.DataSource, DataTable).Rows
+            If fishbowlField("Name") = cbx.Value Then Return fishbowlField("ID")
+        Next
+        Return -1
+    End Function
     ''' <summary>
     ''' Just exit
     ''' </summary>

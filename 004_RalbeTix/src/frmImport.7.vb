@@ -203,7 +203,7 @@ Partial Public Class frmImport
 
 
     ''' <summary>
-    ''' Each mapping entry reads "sales-app field name,Fishbowl custom field id"; entries without a
+    ''' Each mapping entry reads "sales-app field ID,Fishbowl custom field id"; entries without a
     ''' comma are skipped and anything after a second comma is ignored.
     ''' </summary>
     Private Function createCustomFieldInfoForImport(PelleNiaCustomer As ws.Customer) As Dictionary(Of String, Object)
@@ -220,7 +220,7 @@ Partial Public Class frmImport
         For index = 0 To My.Settings.CustomerCustomFieldMapping.Count - 1
             If My.Settings.CustomerCustomFieldMapping.Item(index).Contains(",") Then
                 Dim CustomerCustomFieldCombo() As String = Split(My.Settings.CustomerCustomFieldMapping.Item(index), ",")
-                Dim sciCustomField As ws.CustomFields = cfList.FirstOrDefault(Function(x) x.Name = CustomerCustomFieldCombo(0))
+                Dim sciCustomField As ws.CustomFields = cfList.FirstOrDefault(Function(x) CStr(x.ID) = CustomerCustomFieldCombo(0))
                 ' The value is read by reflection, so the sales-app custom field name must match a
                 ' property on ws.Customer exactly.
                 Dim itemValue As Object = PelleNiaCustomer.GetType().GetProperty(sciCustomField.Name).GetValue(PelleNiaCustomer)
@@ -259,7 +259,7 @@ Partial Public Class frmImport
                 Dim SalesCustomFieldCombo() As String = Split(My.Settings.SalesCustomFieldMapping.Item(index), ",")
                 ' Same mapping rules as the customer version, but values come from ws.Order
                 ' properties and the SalesCustomFieldMapping setting.
-                Dim sciCustomField As ws.CustomFields = cfList.FirstOrDefault(Function(x) x.Name = SalesCustomFieldCombo(0))
+                Dim sciCustomField As ws.CustomFields = cfList.FirstOrDefault(Function(x) CStr(x.ID) = SalesCustomFieldCombo(0))
                 Dim itemValue As Object = PelleNiaSale.GetType().GetProperty(sciCustomField.Name).GetValue(PelleNiaSale)
                 If CustomFieldInfo.ContainsKey(SalesCustomFieldCombo(1)) AndAlso sciCustomField.Data_Type <> ws.Data_Types.List Then
                     OutputCustomfieldDictionary.Add(CustomFieldInfo(SalesCustomFieldCombo(1)).Name, itemValue)

@@ -84,4 +84,64 @@ Partial Public Class frmSettings
         Return False
     End Function
 
+    ''' <summary>
+    ''' Cancel: closes the dialog without saving, so what it changed in memory is dropped too.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        My.Settings.Reload()
+        Close()
+    End Sub
+
+    Private Sub optInvoiceJobSync_CheckedChanged(sender As Object, e As EventArgs) Handles optInvoiceJobSync.CheckedChanged
+        salePrefix.Enabled = optInvoiceJobSync.Checked
+    End Sub
+
+    ''' <summary>
+    ''' "Set Field Mapping": the mapping dialog of the button's table, on a database connection made
+    ''' from the saved settings. The dialog writes the mapping into My.Settings; OK saves it.
+    ''' </summary>
+    Private Sub btnCustomFields_Click(sender As Object, e As EventArgs) Handles btnCustomFields.Click, btnCustomerCustomFields.Click, btnSalesCustomFields.Click
+        Dim table As frmCustomFields.PelleNiaCFTable = frmCustomFields.PelleNiaCFTable.Item
+        If sender Is btnCustomerCustomFields Then table = frmCustomFields.PelleNiaCFTable.Customer
+        If sender Is btnSalesCustomFields Then table = frmCustomFields.PelleNiaCFTable.Sales
+
+        Dim fishbowl As New FishbowlAPI
+        fishbowl.LoadAllCredentialsFromSettings()
+        If Not fishbowl.OpenConnection() Then
+            MsgBox(lblLocationWarning.Text, MsgBoxStyle.Exclamation, "PelleNia")
+            Exit Sub
+        End If
+        Try
+            Using mapping As New frmCustomFields(fishbowl, MyWebService, table)
+                mapping.ShowDialog(Me)
+            End Using
+        Finally
+            fishbowl.CloseConnection()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' "Clear Custom Field Info": an empty mapping, not Nothing, since the readers count it.
+    ''' </summary>
+    Private Sub btnClearCustomFields_Click(sender As Object, e As EventArgs) Handles btnClearCustomFields.Click, btnCustomerClrCustomFields.Click, btnSalesClrCustomFields.Click
+        If sender Is btnCustomerClrCustomFields Then
+            My.Settings.CustomerCustomFieldMapping = New Specialized.StringCollection
+        ElseIf sender Is btnSalesClrCustomFields Then
+            My.Settings.SalesCustomFieldMapping = New Specialized.StringCollection
+        Else
+            My.Settings.CustomFieldMapping = New Specialized.StringCollection
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Checks every customer group, and on the next click unchecks them.
+    ''' </summary>
+    Private Sub btnSelectAllNone_Click(sender As Object, e As EventArgs) Handles btnSelectAllNone.Click
+        Dim check As Boolean = btnSelectAllNone.Text = "Select All"
+        For i As Integer = 0 To lbCustomerAccountGroups.Items.Count - 1
+            lbCustomerAccountGroups.SetItemChecked(i, check)
+        Next
+        btnSelectAllNone.Text = If(check, "Select None", "Select All")
+    End Sub
+
 End Class

@@ -9,60 +9,7 @@ Imports Xunit
 ''' live under the $HOME the script gives this run.
 ''' </summary>
 Public Class StartTests
-    Const WebServiceUser As String = "demo"
-    Const WebServicePassword As String = "demo123"
-
-    Private ReadOnly Settings As RalbeTix.My.MySettings = RalbeTix.My.MySettings.Default
-
-    ''' <summary>
-    ''' Points the program at the web-service stand-in, as the URL setting of its exe config does
-    ''' when it runs on its own.
-    ''' </summary>
-    Public Sub New()
-        Settings("LanriVia_Fishbowl_ws_Integration") = "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("WS_PORT"), "8077") & "/integration.asmx"
-    End Sub
-
-    ''' <summary>
-    ''' Saved settings that reach every stand-in, stored as the program stores them.
-    ''' </summary>
-    Private Sub UseWorkingSettings()
-        Settings.WebServiceUsername = WebServiceUser
-        Settings.WebServicePassword = encryptString(WebServicePassword)
-        Settings.FishbowlServer = "127.0.0.1"
-        Settings.FishbowlPort = 28192
-        Settings.FishbowlUser = "admin"
-        Settings.FishbowlPass = encryptString("admin")
-        Settings.FishbowlDatabase = ""
-        Settings.MySQLServer = "127.0.0.1"
-        Settings.MySQLPort = 33061
-        Settings.MySQLDatabaseName = "fishbowl"
-        Settings.MySQLUser = "gone"
-        Settings.MySQLPw = encryptString("fishbowl")
-        Settings.ItemLocationIDs = ""
-        Settings.Save()
-    End Sub
-
-    ''' <summary>
-    ''' Runs action while a timer closes every dialog that opens on this thread (message boxes and
-    ''' frmSettings); returns the type names of the dialogs it closed.
-    ''' </summary>
-    Private Function ClosingDialogs(action As Action) As List(Of String)
-        Dim closed As New List(Of String)
-        Using timer As New Timer With {.Interval = 300}
-            AddHandler timer.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If f.Modal Then
-                                               closed.Add(f.GetType().Name)
-                                               f.DialogResult = DialogResult.Cancel
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            timer.Start()
-            action()
-        End Using
-        Return closed
-    End Function
+    Inherits ProgramTests
 
     <Fact>
     Public Sub SavedSettingsLogInAndReachTheTray()
