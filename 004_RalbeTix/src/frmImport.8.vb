@@ -132,9 +132,9 @@ Partial Public Class frmImport
         sb.AppendLine("LEFT JOIN sysuser ON so.SALESMAN = sysuser.username")
 
         If MyFishbowl.FishbowlConnectionType = MyFishbowl.FishbowlConnection.MySQL Then
-            sb.AppendLine("WHERE postso.datecreated > '" & Format(My.Settings.UploadInvoices, "MM-dd-yyyy") & "' ORDER BY postso.id ")
-        Else
             sb.AppendLine("WHERE postso.datecreated > '" & Format(My.Settings.UploadInvoices, "yyyy-MM-dd") & "' ORDER BY postso.id ")
+        Else
+            sb.AppendLine("WHERE postso.datecreated > '" & Format(My.Settings.UploadInvoices, "MM-dd-yyyy") & "' ORDER BY postso.id ")
         End If
 
         q = sb.ToString

@@ -126,6 +126,11 @@ namespace WebService
                 case "InsertLog":
                     Log.Add(new LogEntry { Time = DateTime.UtcNow, Name = (string)args[0], Message = (string)args[1], ComputerName = (string)args[2], UserID = (int?)args[3] ?? 0 });
                     return new object[0];
+                // Sales in one status; NewOrdersOnly leaves out those already sent on (with a
+                // Remote_Code), ExcludeHold_Credit those on credit hold.
+                case "GetOrdersByOrderStatusID":
+                    return One(Records(typeof(Order)).Cast<Order>().Where(o => o.JobStatusID == (int)args[0]
+                        && !((bool)args[1] && !string.IsNullOrEmpty(o.Remote_Code)) && !((bool)args[2] && o.Hold_Credit)).ToArray());
             }
             return ByConvention(method, args, user) ?? throw CannotServe(method);
         }
