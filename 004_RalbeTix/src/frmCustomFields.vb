@@ -89,11 +89,16 @@ Public Class frmCustomFields
                             Case RalbeTix.ws.Data_Types.Bit
                                 CBX.DataSource = GetFishbowlFields("6", CustomFieldTable)
                         End Select
-                        ' These names must match the columns built in GetFishbowlFields. The cell
-                        ' Value holds the Fishbowl field's name, since Mono's combo cell shows and
-                        ' returns its Value as it is; Save maps the name back to the ID.
-                        CBX.DisplayMember = "Name"
-                        CBX.ValueMember = "Name"
+                        ' Mono's combo cell and its drop-down show their items and Value as they
+                        ' are, so the cell lists the fields' names and keeps their table in Tag;
+                        ' Save maps the chosen name back to the Fishbowl field ID.
+                        If CBX.DataSource IsNot Nothing Then
+                            CBX.Tag = CBX.DataSource
+                            CBX.DataSource = Nothing
+                            For Each fishbowlField As DataRow In DirectCast(CBX.Tag, DataTable).Rows
+                                CBX.Items.Add(fishbowlField("Name"))
+                            Next
+                        End If
 
                         ''Add to the datagridview
                         DG.Rows.Add(row)
@@ -258,7 +263,7 @@ Public Class frmCustomFields
 
                 ''Set the value of the combobox to the saved field's name
                 Dim cell As DataGridViewComboBoxCell = DirectCast(row.Cells(1), DataGridViewComboBoxCell)
-                Dim found As DataRow() = DirectCast(cell.DataSource, DataTable).Select("ID = " & CustomFieldSelected)
+                Dim found As DataRow() = DirectCast(cell.Tag, DataTable).Select("ID = " & CustomFieldSelected)
                 If found.Length > 0 Then cell.Value = found(0)("Name")
             End If
         Next
@@ -302,7 +307,7 @@ Public Class frmCustomFields
     ''' The ID of the Fishbowl field that a combo cell holds by name; -1 for the blank choice.
     ''' </summary>
     Private Function FishbowlFieldID(ByVal cbx As DataGridViewComboBoxCell) As Integer
-        For Each fishbowlField As DataRow In DirectCast(cbx.DataSource, DataTable).Rows
+        For Each fishbowlField As DataRow In DirectCast(cbx.Tag, DataTable).Rows
             If fishbowlField("Name") = cbx.Value Then Return fishbowlField("ID")
         Next
         Return -1

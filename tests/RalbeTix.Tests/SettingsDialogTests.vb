@@ -41,7 +41,7 @@ Public Class SettingsDialogTests
                         mapping = f
                         Dim row = mapping.DG.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value = "Delivery Notes")
                         Dim cell = DirectCast(row.Cells(1), DataGridViewComboBoxCell)
-                        offered = DirectCast(cell.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))).ToArray()
+                        offered = cell.Items.Cast(Of String)().ToArray()
                         cell.Value = "PelleNia Job No"
                         mapping.btnOK.PerformClick()
                     End If
