@@ -156,7 +156,7 @@ Partial Public Class frmImport
                     JOrder.Tax_Payable = JCustomer.Default_Tax_Payable
                     JOrder.Remote_Code = MyReader.Item("UniqueID")
                     JOrder.Date_Created = MyReader.Item("datecreated")
-                    JOrder.Purchase_Order_No = MyReader.Item("CUSTOMERPO")
+                    JOrder.Purchase_Order_No = MyReader.Item("CUSTOMERPO").ToString
 
                     Dim JSUsers = GetUserList()
                     Dim JSUser = JSUsers.Where(Function(d) d.First = MyReader.Item("salespersonFirstName").ToString AndAlso d.Last = MyReader.Item("salespersonLastName").ToString)
