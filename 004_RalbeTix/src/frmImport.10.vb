@@ -1,13 +1,11 @@
+Imports Newtonsoft.Json
 Imports Sales = CALDERIX.Fishbowl.Client.Import.Sales
+Imports SDK = CALDERIX.Fishbowl.Client.Models.XML
 
 Partial Public Class frmImport
     Inherits Form
 
 #Region "Integration steps written by later issues"
-
-    Private Sub UploadCustomers()
-        Throw New NotImplementedException("UploadCustomers is written in issue 6/8.")
-    End Sub
 
     Private Sub UploadItemCategories()
         Throw New NotImplementedException("UploadItemCategories is written in issue 7/8.")
@@ -215,6 +213,242 @@ Partial Public Class frmImport
         MyWebService.Reload()
         BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, "Sale #" & order.ID & " added to Fishbowl as sales order " & soNum))
         Return ""
+    End Function
+
+    ''' <summary>
+    ''' Fishbowl customers become PelleNia customers keyed by Remote_Code = the Fishbowl customer id,
+    ''' after the payment terms: inserted when new, updated when changed, only those in the groups
+    ''' of CustomerAccountGroupIDs when it is set. With DeleteLanriViaCustomersNoRemoteCode, PelleNia
+    ''' customers that no Fishbowl customer matches are set to status 1.
+    ''' </summary>
+    Private Sub UploadCustomers()
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Synchronising payment terms"))
+        Dim paymentTermIDs As Dictionary(Of String, Integer) = UploadPaymentTerms()
+
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Downloading existing customer list from PelleNia"))
+        Dim customers As New List(Of ws.Customer)(MyWebService.PelleNia.GetCustomersWithAddresses())
+        MyWebService.Reload()
+        Dim users As List(Of ws.User) = GetUserList()
+        Dim cfList As New List(Of ws.CustomFields)(MyWebService.PelleNia.GetCustomFieldsForSync(Nothing, New Date(2000, 1, 1)))
+        MyWebService.Reload()
+        Dim mapping As Specialized.StringCollection = If(My.Settings.CustomerCustomFieldMapping, New Specialized.StringCollection)
+        Dim fishbowlFields As Dictionary(Of String, CustomFieldInfo) = If(mapping.Count > 0, getFBCustomFieldInfo(frmCustomFields.PelleNiaCFTable.Customer), Nothing)
+
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Reading customers from Fishbowl"))
+        ' A customer in several groups is taken once, with its first group.
+        Dim allRows As List(Of Dictionary(Of String, Object)) = ReadFishbowlRows(MyFishbowl.Connection,
+            "SELECT customer.id, customer.accountId, customer.name, customer.number, customer.parentId, customer.statusId, customer.activeFlag, " &
+            "customer.taxExempt, customer.defaultPaymentTermsId, customer.note, customer.customFields, sysuser.firstName, sysuser.lastName, " &
+            "accountgroup.id AS groupId, accountgroup.name AS groupName FROM customer " &
+            "LEFT JOIN sysuser ON sysuser.id = customer.defaultSalesmanId " &
+            "LEFT JOIN accountgrouprelation ON accountgrouprelation.accountId = customer.accountId " &
+            "LEFT JOIN accountgroup ON accountgroup.id = accountgrouprelation.groupId ORDER BY customer.id, accountgroup.id").
+            GroupBy(Function(r) CStr(r("id"))).Select(Function(g) g.First()).ToList()
+        Dim groupIDs As String() = Split(My.Settings.CustomerAccountGroupIDs, ",")
+        Dim rows As List(Of Dictionary(Of String, Object)) = allRows.Where(Function(r) My.Settings.CustomerAccountGroupIDs.Length = 0 OrElse
+            (r("groupId") IsNot Nothing AndAlso groupIDs.Contains(CStr(r("groupId"))))).ToList()
+
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarMax, rows.Count))
+        Dim added, updated, removed As Integer
+        For i As Integer = 0 To rows.Count - 1
+            Dim row As Dictionary(Of String, Object) = rows(i)
+            BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading customers " & i + 1 & " of " & rows.Count))
+            Dim existing As ws.Customer = GetCustomerByRemoteCode(customers, CStr(row("id")))
+            Dim customer As ws.Customer = If(existing Is Nothing, New ws.Customer, DeepCloneHelper.DeepClone(existing))
+            customer.Remote_Code = CStr(row("id"))
+            customer.Name = row("name")
+            customer.Code = row("number")
+            customer.Comments = row("note")
+            customer.Status = If(CBool(row("activeFlag")), ws.Status.Active, ws.Status.Inactive)
+            customer.Default_Tax_Payable = Not CBool(row("taxExempt"))
+            customer.Discount_Group = row("groupName")
+            If row("defaultPaymentTermsId") IsNot Nothing AndAlso paymentTermIDs.ContainsKey(CStr(row("defaultPaymentTermsId"))) Then
+                customer.Default_PaymentTermsID = paymentTermIDs(CStr(row("defaultPaymentTermsId")))
+            End If
+            ' Fishbowl's "Hold Sales" status; CreditHold 2 leaves both flags alone.
+            Dim holdSales As Boolean = CInt(row("statusId")) = 30
+            If My.Settings.CreditHold = 0 Then customer.Hold_Freeze = holdSales
+            If My.Settings.CreditHold = 1 Then customer.Hold_Credit = holdSales
+            If My.Settings.CustomerJSUsers = 1 Then
+                Dim reps As List(Of ws.User) = users.Where(Function(u) u.First = CStr(row("firstName")) AndAlso u.Last = CStr(row("lastName"))).ToList()
+                customer.JSUserID = If(reps.Count = 1, {reps(0).ID}, Nothing)
+            End If
+
+            ' The default contacts give the person's name, phones and e-mail.
+            Dim contactName As String = ""
+            For Each contact As Dictionary(Of String, Object) In ReadFishbowlRows(MyFishbowl.Connection, "SELECT contactName, datus, typeId FROM contact WHERE accountId = @p0 AND defaultFlag = 1 ORDER BY id", row("accountId"))
+                If contactName.Length = 0 Then contactName = If(contact("contactName"), "")
+                Select Case CInt(contact("typeId"))
+                    Case 10 : customer.Home_Phone = contact("datus")
+                    Case 20 : customer.Business_Phone = contact("datus")
+                    Case 30 : customer.Mobile_Phone = contact("datus")
+                    Case 40 : customer.Fax = contact("datus")
+                    Case 50 : customer.Email = contact("datus")
+                End Select
+            Next
+            GetFirstAndLastName(contactName, customer.First_Name, customer.Last_Name)
+
+            If mapping.Count > 0 AndAlso row("customFields") IsNot Nothing Then
+                SetCustomerCustomFields(customer, Linq.JObject.Parse(row("customFields")), fishbowlFields, cfList)
+            End If
+
+            ' The parent customer's addresses when UseCustomerParentAddress and there is a parent.
+            Dim parent As Dictionary(Of String, Object) = If(My.Settings.UseCustomerParentAddress AndAlso row("parentId") IsNot Nothing,
+                allRows.FirstOrDefault(Function(r) CStr(r("id")) = CStr(row("parentId"))), Nothing)
+            Dim addresses As List(Of Dictionary(Of String, Object)) = GetFishbowlAddresses(If(parent, row)("accountId"))
+            If addresses.Count > 0 Then
+                Dim lines() As String = Split(If(addresses(0)("address"), ""), vbLf)
+                customer.Address_Line_1 = lines(0)
+                customer.Address_Line_2 = If(lines.Length > 1, String.Join(" ", lines.Skip(1)), Nothing)
+                customer.Suburb = addresses(0)("city")
+                customer.State = addresses(0)("stateCode")
+                customer.Postcode = addresses(0)("zip")
+                customer.Country = addresses(0)("countryName")
+            End If
+
+            If existing Is Nothing Then
+                customer.Modified = Now.ToUniversalTime
+                customer.ID = MyWebService.PelleNia.InsertCustomer(customer)
+                added += 1
+            ElseIf JsonConvert.SerializeObject(customer) <> JsonConvert.SerializeObject(existing) Then
+                customer.Modified = Now.ToUniversalTime
+                MyWebService.PelleNia.UpdateCustomer(customer)
+                updated += 1
+            End If
+            MyWebService.Reload()
+
+            For Each fishbowlAddress As Dictionary(Of String, Object) In addresses
+                Dim old As ws.Address = If(existing?.Addresses, New ws.Address() {}).FirstOrDefault(Function(a) a.Remote_Code = CStr(fishbowlAddress("id")))
+                Dim address As ws.Address = If(old Is Nothing, New ws.Address, DeepCloneHelper.DeepClone(old))
+                Dim lines() As String = Split(If(fishbowlAddress("address"), ""), vbLf)
+                address.Remote_Code = CStr(fishbowlAddress("id"))
+                address.CustomerID = customer.ID
+                address.Name = fishbowlAddress("name")
+                address.Address_Line_1 = lines(0)
+                address.Address_Line_2 = If(lines.Length > 1, String.Join(" ", lines.Skip(1)), Nothing)
+                address.Suburb = fishbowlAddress("city")
+                address.State = fishbowlAddress("stateCode")
+                address.Postcode = fishbowlAddress("zip")
+                address.Country = fishbowlAddress("countryName")
+                address.Address_Type = If(CInt(fishbowlAddress("typeID")) = 10, ws.Address_Type.Delivery, ws.Address_Type.Billing)
+                address.IsDefault = True
+                address.Status = ws.Status.Active
+                If old Is Nothing Then
+                    address.Modified = Now.ToUniversalTime
+                    MyWebService.PelleNia.InsertAddress(address)
+                ElseIf JsonConvert.SerializeObject(address) <> JsonConvert.SerializeObject(old) Then
+                    address.Modified = Now.ToUniversalTime
+                    MyWebService.PelleNia.UpdateAddress(address)
+                End If
+                MyWebService.Reload()
+            Next
+            BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarValue, i + 1))
+        Next
+
+        If My.Settings.DeleteLanriViaCustomersNoRemoteCode Then
+            Dim fishbowlIDs As List(Of String) = allRows.Select(Function(r) CStr(r("id"))).ToList()
+            For Each customer As ws.Customer In customers
+                If customer.Status = ws.Status.Active AndAlso Not fishbowlIDs.Contains(If(customer.Remote_Code, "")) Then
+                    customer.Status = ws.Status.Inactive
+                    customer.Modified = Now.ToUniversalTime
+                    MyWebService.PelleNia.UpdateCustomer(customer)
+                    MyWebService.Reload()
+                    removed += 1
+                End If
+            Next
+        End If
+
+        Dim summary As String = "Customers added: " & added & ", updated: " & updated & ", removed: " & removed
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, summary))
+        MyWebService.PelleNia.InsertLog("UploadCustomers", summary, My.Computer.Name, MyWebService.UserID)
+        MyWebService.Reload()
+    End Sub
+
+    ''' <summary>
+    ''' Fishbowl's payment terms as PelleNia payment terms keyed by Remote_Code = the Fishbowl id;
+    ''' returns the PelleNia ID for each Fishbowl id. The web service can only add terms, so a term
+    ''' that changed is added again and the newest one is used.
+    ''' </summary>
+    Private Function UploadPaymentTerms() As Dictionary(Of String, Integer)
+        Dim existing As New List(Of ws.PaymentTerms)(MyWebService.PelleNia.GetPaymentTerms())
+        MyWebService.Reload()
+        Dim ids As New Dictionary(Of String, Integer)
+        For Each row As Dictionary(Of String, Object) In ReadFishbowlRows(MyFishbowl.Connection, "SELECT id, name, netDays, nextMonth, activeFlag FROM paymentterms")
+            Dim terms As New ws.PaymentTerms With {.Remote_Code = CStr(row("id")), .Name = row("name"), .Days = row("netDays"),
+                .End_Of_Month = CBool(row("nextMonth")), .Status = If(CBool(row("activeFlag")), ws.Status.Active, ws.Status.Inactive)}
+            Dim current As ws.PaymentTerms = existing.LastOrDefault(Function(t) t.Remote_Code = terms.Remote_Code)
+            If current Is Nothing OrElse HasPaymentTermsChanged(terms, current) Then
+                current = terms
+                current.ID = MyWebService.PelleNia.InsertPaymentTerms(terms)
+                MyWebService.Reload()
+            End If
+            ids(terms.Remote_Code) = current.ID
+        Next
+        Return ids
+    End Function
+
+    ''' <summary>
+    ''' A Fishbowl account's default main-office, billing and shipping addresses, in that order, less
+    ''' those that RemoveDuplicateAddresses finds repeated.
+    ''' </summary>
+    Private Function GetFishbowlAddresses(ByVal accountId As Object) As List(Of Dictionary(Of String, Object))
+        Dim rows As List(Of Dictionary(Of String, Object)) = ReadFishbowlRows(MyFishbowl.Connection,
+            "SELECT address.id, address.name, address.address, address.city, address.zip, stateconst.code AS stateCode, countryconst.name AS countryName, address.typeID " &
+            "FROM address LEFT JOIN stateconst ON stateconst.id = address.stateId LEFT JOIN countryconst ON countryconst.id = address.countryId " &
+            "WHERE address.accountId = @p0 AND address.defaultFlag = 1 AND address.activeFlag = 1 AND address.typeID IN (10, 20, 50) ORDER BY address.typeID DESC", accountId)
+        Dim built As List(Of SDK.Address) = rows.Select(Function(r) New SDK.Address With {.Name = r("name"), .Street = r("address"), .City = r("city"), .Zip = r("zip"),
+            .State = New SDK.State With {.Code = r("stateCode")}, .Country = New SDK.Country With {.Name = r("countryName")}}).ToList()
+        Dim kept As New List(Of SDK.Address)(built)
+        RemoveDuplicateAddresses(kept)
+        Return rows.Where(Function(r, i) kept.Contains(built(i))).ToList()
+    End Function
+
+    ''' <summary>
+    ''' Sets the PelleNia customer's fields that CustomerCustomFieldMapping ("PelleNia field ID,Fishbowl
+    ''' field id") maps, from the Fishbowl customer's custom field values, which are keyed by name.
+    ''' </summary>
+    Private Sub SetCustomerCustomFields(ByVal customer As ws.Customer, ByVal values As Linq.JObject, ByVal fishbowlFields As Dictionary(Of String, CustomFieldInfo), ByVal cfList As List(Of ws.CustomFields))
+        For Each entry As String In My.Settings.CustomerCustomFieldMapping
+            Dim pair() As String = Split(entry, ",")
+            Dim field As ws.CustomFields = cfList.FirstOrDefault(Function(x) CStr(x.ID) = pair(0))
+            If field Is Nothing OrElse pair.Length < 2 OrElse Not fishbowlFields.ContainsKey(pair(1)) Then Continue For
+            Dim value As Linq.JToken = values(fishbowlFields(pair(1)).Name)
+            Dim target As Reflection.PropertyInfo = customer.GetType().GetProperty(field.Name)
+            If value Is Nothing Then
+                target.SetValue(customer, Nothing)
+            ElseIf field.Data_Type = ws.Data_Types.List Then
+                target.SetValue(customer, New ws.Data_List With {.Text = value.ToString()})
+            Else
+                target.SetValue(customer, value.ToObject(If(Nullable.GetUnderlyingType(target.PropertyType), target.PropertyType)))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The rows of a query on a Fishbowl database connection, each by column name in any case,
+    ''' with NULL as Nothing; values are passed as the parameters @p0, @p1, ...
+    ''' </summary>
+    Private Function ReadFishbowlRows(ByVal connection As IDbConnection, ByVal sql As String, ByVal ParamArray values() As Object) As List(Of Dictionary(Of String, Object))
+        Dim rows As New List(Of Dictionary(Of String, Object))
+        Using command As IDbCommand = connection.CreateCommand()
+            command.CommandText = sql
+            For i As Integer = 0 To values.Length - 1
+                Dim parameter As IDbDataParameter = command.CreateParameter()
+                parameter.ParameterName = "@p" & i
+                parameter.Value = values(i)
+                command.Parameters.Add(parameter)
+            Next
+            Using reader As IDataReader = command.ExecuteReader()
+                While reader.Read()
+                    Dim row As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+                    For i As Integer = 0 To reader.FieldCount - 1
+                        row(reader.GetName(i)) = If(reader.IsDBNull(i), Nothing, reader.GetValue(i))
+                    Next
+                    rows.Add(row)
+                End While
+            End Using
+        End Using
+        Return rows
     End Function
 
     ''' <summary>

@@ -65,6 +65,12 @@ namespace WebService
                     ?? throw new InvalidDataException("The seed names an unknown ws type: " + pair.Key);
                 service.Records(type).AddRange(pair.Value.Select(j => j.ToObject(type)));
             }
+            // A customer's addresses are kept as Address records, as InsertAddress adds them.
+            foreach (Customer customer in service.Records(typeof(Customer)))
+            {
+                service.Records(typeof(Address)).AddRange(customer.Addresses ?? new Address[0]);
+                customer.Addresses = null;
+            }
             // The users' public part, unless the seed lists ws.User records itself.
             var users = service.Records(typeof(User));
             if (users.Count == 0)
@@ -126,6 +132,11 @@ namespace WebService
                 case "InsertLog":
                     Log.Add(new LogEntry { Time = DateTime.UtcNow, Name = (string)args[0], Message = (string)args[1], ComputerName = (string)args[2], UserID = (int?)args[3] ?? 0 });
                     return new object[0];
+                case "GetCustomersWithAddresses":
+                    var customers = Records(typeof(Customer)).Cast<Customer>().ToArray();
+                    foreach (var customer in customers)
+                        customer.Addresses = Records(typeof(Address)).Cast<Address>().Where(a => a.CustomerID == customer.ID).ToArray();
+                    return One(customers);
                 // Sales in one status; NewOrdersOnly leaves out those already sent on (with a
                 // Remote_Code), ExcludeHold_Credit those on credit hold.
                 case "GetOrdersByOrderStatusID":

@@ -117,16 +117,16 @@ INSERT INTO locationgroup (id, name, activeFlag) VALUES
     (3, 'Old Depot', 0);
 
 -- ---------------------------------------------------------------------------------------------
--- Accounts: 1 the company, 2-5 customers, 6-8 vendors
+-- Accounts: 1 the company, 2-5 and 9 customers, 6-8 vendors
 -- ---------------------------------------------------------------------------------------------
 
 INSERT INTO account (id, typeId) VALUES
-    (1, 30), (2, 10), (3, 10), (4, 10), (5, 10), (6, 20), (7, 20), (8, 20);
+    (1, 30), (2, 10), (3, 10), (4, 10), (5, 10), (6, 20), (7, 20), (8, 20), (9, 10);
 
 INSERT INTO accountgroup (id, name) VALUES (1, 'Wholesale'), (2, 'Retail');
 
 INSERT INTO accountgrouprelation (id, accountId, groupId) VALUES
-    (1, 2, 1), (2, 3, 1), (3, 4, 2);
+    (1, 2, 1), (2, 3, 1), (3, 4, 2), (4, 9, 1);
 
 INSERT INTO customer (id, accountId, name, number, statusId, activeFlag, defaultSalesmanId,
                       defaultPaymentTermsId, defaultShipTermsId, defaultCarrierId, taxRateId,
@@ -141,6 +141,11 @@ INSERT INTO customer (id, accountId, name, number, statusId, activeFlag, default
         'Account on hold: overdue invoices.', NULL, '{}', NOW() - INTERVAL 200 DAY),
     (4, 5, 'Sunset Supply Inc.', 'C1004', 10, 1, 3, 2, 1, 2, 2, 1, 2500,
         'Export customer, no GST.', 'https://sunsetsupply.example', '{}', NOW() - INTERVAL 100 DAY);
+
+-- A branch of Acme Cafe with no addresses of its own: it uses its parent's.
+INSERT INTO customer (id, accountId, name, number, parentId, statusId, activeFlag, defaultSalesmanId,
+                      defaultPaymentTermsId, taxExempt, customFields) VALUES
+    (5, 9, 'Acme Cafe Kiosk', 'C1005', 1, 10, 1, 2, 2, 0, '{"Region": "Sydney Metro"}');
 
 INSERT INTO vendor (id, accountId, name, activeFlag) VALUES
     (1, 6, 'Ceramics Wholesale Pty Ltd', 1),
@@ -179,7 +184,8 @@ INSERT INTO contact (id, accountId, addressId, contactName, datus, typeId, defau
     (11, 4, 10, 'Dan Murphy',   'dan@outback.example', 50, 1),
     (12, 5, 13, 'Maria Garcia', '+1 310 555 0404', 20, 1),
     (13, 5, 13, 'Maria Garcia', 'maria@sunsetsupply.example', 50, 1),
-    (14, 5, 13, 'Maria Garcia', 'https://sunsetsupply.example', 70, 1);
+    (14, 5, 13, 'Maria Garcia', 'https://sunsetsupply.example', 70, 1),
+    (15, 9, NULL, 'Kim Nguyen',   '0400 555 505', 30, 1);
 
 -- ---------------------------------------------------------------------------------------------
 -- Units, parts, products, costs

@@ -146,4 +146,52 @@ Public Class RunTests
             Close(main)
         End Try
     End Sub
+
+    Private Shared Sub RunStep(main As frmImport, name As String)
+        MyFishbowl.OpenConnection()
+        Try
+            GetType(frmImport).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+        Finally
+            MyFishbowl.CloseConnection()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CustomerStepPutsFishbowlCustomersIntoPelleNiaAndUpdatesOnlyChanges()
+        Dim main = StartProgram()
+        Settings.CustomerAccountGroupIDs = "1"
+        Settings.UseCustomerParentAddress = True
+        Settings.DeleteLanriViaCustomersNoRemoteCode = True
+        Settings.CreditHold = 1
+        Settings.CustomerJSUsers = 0
+        Try
+            Dim stray = MyWebService.PelleNia.InsertCustomer(New ws.Customer With {.Name = "Walk-in " & Now.Ticks, .Status = 0})
+            RunStep(main, "UploadCustomers")
+
+            Dim acme = MyWebService.PelleNia.GetCustomerByRemote_Code("1")
+            Dim netThirty = MyWebService.PelleNia.GetPaymentTerms().Last(Function(t) t.Remote_Code = "2")
+            Assert.Equal({"Acme Cafe Pty Ltd", "C1001", "Wholesale", "Sam", "Lee", "sam@acmecafe.example", "1 Bean Lane"},
+                         {acme.Name, acme.Code, acme.Discount_Group, acme.First_Name, acme.Last_Name, acme.Email, acme.Address_Line_1})
+            Assert.Equal(netThirty.ID, acme.Default_PaymentTermsID)
+            Dim addresses = Function(c As ws.Customer) MyWebService.PelleNia.GetCustomersWithAddresses().Single(Function(x) x.ID = c.ID).Addresses.
+                Select(Function(a) a.Remote_Code & " " & a.Address_Type.ToString() & " " & a.Address_Line_1 & "/" & a.Address_Line_2).OrderBy(Function(a) a).ToArray()
+            Assert.Equal({"3 Billing 1 Bean Lane/", "4 Billing PO Box 100/", "5 Delivery 1 Bean Lane/Rear entrance"}, addresses(acme))
+            Dim kiosk = MyWebService.PelleNia.GetCustomerByRemote_Code("5")
+            Assert.Equal(addresses(acme), addresses(kiosk))
+            Assert.Equal({"Kim", "Nguyen"}, {kiosk.First_Name, kiosk.Last_Name})
+            Assert.Equal({"6 Billing 88 Wharf Street/"}, addresses(MyWebService.PelleNia.GetCustomerByRemote_Code("2")))
+            Assert.Null(MyWebService.PelleNia.GetCustomerByRemote_Code("3"))
+            Assert.Equal(1, MyWebService.PelleNia.GetCustomerByID(stray).Status)
+
+            Query(main, "UPDATE customer SET name = 'Harbour Hardware Pty Ltd' WHERE id = 2")
+            Settings.CustomerAccountGroupIDs = ""
+            RunStep(main, "UploadCustomers")
+            Assert.Equal(acme.Modified, MyWebService.PelleNia.GetCustomerByRemote_Code("1").Modified)
+            Assert.Equal(kiosk.Modified, MyWebService.PelleNia.GetCustomerByRemote_Code("5").Modified)
+            Assert.Equal("Harbour Hardware Pty Ltd", MyWebService.PelleNia.GetCustomerByRemote_Code("2").Name)
+            Assert.True(MyWebService.PelleNia.GetCustomerByRemote_Code("3").Hold_Credit)
+        Finally
+            Close(main)
+        End Try
+    End Sub
 End Class
