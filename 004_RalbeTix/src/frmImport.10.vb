@@ -1,3 +1,4 @@
+Imports MySql.Data.MySqlClient
 Imports Newtonsoft.Json
 Imports Sales = CALDERIX.Fishbowl.Client.Import.Sales
 Imports SDK = CALDERIX.Fishbowl.Client.Models.XML
@@ -6,15 +7,6 @@ Partial Public Class frmImport
     Inherits Form
 
 #Region "Integration steps written by later issues"
-
-    Private Sub UploadItemCategories()
-        Throw New NotImplementedException("UploadItemCategories is written in issue 7/8.")
-    End Sub
-
-    Private Sub GetProducts()
-        Throw New NotImplementedException("GetProducts is written in issue 7/8.")
-    End Sub
-
     Private Sub UploadItemPrices()
         Throw New NotImplementedException("UploadItemPrices is written in issue 8/8.")
     End Sub
@@ -23,41 +15,6 @@ Partial Public Class frmImport
         Throw New NotImplementedException("UploadDiscounts is written in issue 8/8.")
     End Sub
 
-    Private Function GetNoneTaxCode(ByRef JTaxCodes As List(Of ws.TaxCode)) As ws.TaxCode
-        Throw New NotImplementedException("GetNoneTaxCode is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Function GetTaxCodeByRemoteCode(ByRef JTaxCodes As List(Of ws.TaxCode), ByVal remote_code As String) As ws.TaxCode
-        Throw New NotImplementedException("GetTaxCodeByRemoteCode is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Function ResizeImage(ByVal img As Image, ByVal maxWidth As Integer, ByVal maxHeight As Integer) As Image
-        Throw New NotImplementedException("ResizeImage is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Function ImageToBytesJPG(ByVal img As Image) As Byte()
-        Throw New NotImplementedException("ImageToBytesJPG is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Function GetStandardCostForProductsAsync(ByVal ProductIds As List(Of Integer)) As Task(Of Dictionary(Of Integer, Double))
-        Throw New NotImplementedException("GetStandardCostForProductsAsync is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Function GetLastCostForProductsAsync(ByVal ProductIds As List(Of Integer)) As Task(Of Dictionary(Of Integer, Double))
-        Throw New NotImplementedException("GetLastCostForProductsAsync is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Function GetUncategorisedItemCategoryID() As Integer
-        Throw New NotImplementedException("GetUncategorisedItemCategoryID is written with GetProducts in issue 7/8.")
-    End Function
-
-    Private Sub AddDeletedItemsToList(ByVal InactiveProductIds As List(Of Integer), ByVal PelleNiaUploadList As List(Of PelleNiaProductUpload))
-        Throw New NotImplementedException("AddDeletedItemsToList is written with GetProducts in issue 7/8.")
-    End Sub
-
-    Private Sub CheckFishbowlProductsAgainstPelleNia(ByVal PelleNiaUploadList As List(Of PelleNiaProductUpload), ByVal ProductIds As List(Of Integer), ByVal ProductInformation As Dictionary(Of Integer, FishbowlProductInfo), ByVal AverageCostOfProducts As Dictionary(Of Integer, Double), ByVal DefaultVendorCosts As Dictionary(Of Integer, Double), ByVal LastCosts As Dictionary(Of Integer, Double), ByVal StandardCosts As Dictionary(Of Integer, Double), ByVal FishbowlInventoryInLocations As Dictionary(Of String, FishbowlProductInLocation), ByVal PelleNiaProducts As Dictionary(Of String, ws.Item), ByVal PelleNiaLocations As Dictionary(Of String, Integer), ByVal PelleNiaCategories As Dictionary(Of String, Integer), ByVal pelleNiaAndFbTaxCodeDict As Dictionary(Of Integer, Integer), ByVal CustomFields As List(Of ws.CustomFields), ByVal UncategorisedID As Integer)
-        Throw New NotImplementedException("CheckFishbowlProductsAgainstPelleNia is written with GetProducts in issue 7/8.")
-    End Sub
 #End Region
 
     ''' <summary>
@@ -289,7 +246,8 @@ Partial Public Class frmImport
             GetFirstAndLastName(contactName, customer.First_Name, customer.Last_Name)
 
             If mapping.Count > 0 AndAlso row("customFields") IsNot Nothing Then
-                SetCustomerCustomFields(customer, Linq.JObject.Parse(row("customFields")), fishbowlFields, cfList)
+                Dim values As Linq.JObject = Linq.JObject.Parse(row("customFields"))
+                SetMappedCustomFields(customer, mapping, cfList, Function(id) If(fishbowlFields.ContainsKey(id), values(fishbowlFields(id).Name), Nothing))
             End If
 
             ' The parent customer's addresses when UseCustomerParentAddress and there is a parent.
@@ -404,22 +362,22 @@ Partial Public Class frmImport
     End Function
 
     ''' <summary>
-    ''' Sets the PelleNia customer's fields that CustomerCustomFieldMapping ("PelleNia field ID,Fishbowl
-    ''' field id") maps, from the Fishbowl customer's custom field values, which are keyed by name.
+    ''' Sets the fields of a PelleNia record that a mapping ("PelleNia field ID,Fishbowl field id")
+    ''' names, with the value valueOf gives for the Fishbowl field id (none clears the field).
     ''' </summary>
-    Private Sub SetCustomerCustomFields(ByVal customer As ws.Customer, ByVal values As Linq.JObject, ByVal fishbowlFields As Dictionary(Of String, CustomFieldInfo), ByVal cfList As List(Of ws.CustomFields))
-        For Each entry As String In My.Settings.CustomerCustomFieldMapping
+    Private Sub SetMappedCustomFields(ByVal record As Object, ByVal mapping As Specialized.StringCollection, ByVal cfList As List(Of ws.CustomFields), ByVal valueOf As Func(Of String, Linq.JToken))
+        For Each entry As String In mapping
             Dim pair() As String = Split(entry, ",")
             Dim field As ws.CustomFields = cfList.FirstOrDefault(Function(x) CStr(x.ID) = pair(0))
-            If field Is Nothing OrElse pair.Length < 2 OrElse Not fishbowlFields.ContainsKey(pair(1)) Then Continue For
-            Dim value As Linq.JToken = values(fishbowlFields(pair(1)).Name)
-            Dim target As Reflection.PropertyInfo = customer.GetType().GetProperty(field.Name)
-            If value Is Nothing Then
-                target.SetValue(customer, Nothing)
+            If field Is Nothing OrElse pair.Length < 2 Then Continue For
+            Dim value As Linq.JToken = valueOf(pair(1))
+            Dim target As Reflection.PropertyInfo = record.GetType().GetProperty(field.Name)
+            If value Is Nothing OrElse value.Type = Linq.JTokenType.Null Then
+                target.SetValue(record, Nothing)
             ElseIf field.Data_Type = ws.Data_Types.List Then
-                target.SetValue(customer, New ws.Data_List With {.Text = value.ToString()})
+                target.SetValue(record, New ws.Data_List With {.Text = value.ToString()})
             Else
-                target.SetValue(customer, value.ToObject(If(Nullable.GetUnderlyingType(target.PropertyType), target.PropertyType)))
+                target.SetValue(record, value.ToObject(If(Nullable.GetUnderlyingType(target.PropertyType), target.PropertyType)))
             End If
         Next
     End Sub
@@ -450,6 +408,320 @@ Partial Public Class frmImport
         End Using
         Return rows
     End Function
+
+    ''' <summary>
+    ''' Fishbowl's product tree becomes PelleNia item categories keyed by Remote_Code = the tree node
+    ''' id, parents before children (ParentID is the parent's PelleNia ID, 0 at the top); categories
+    ''' whose node is gone are set to status 1.
+    ''' </summary>
+    Private Sub UploadItemCategories()
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading item categories"))
+        Dim categories As New List(Of ws.ItemCategory)(MyWebService.PelleNia.GetItemCategories())
+        MyWebService.Reload()
+        Dim pending As List(Of Dictionary(Of String, Object)) = ReadFishbowlRows(MyFishbowl.Connection, "SELECT id, name, description, parentId FROM producttree ORDER BY id")
+        Dim ids As New Dictionary(Of String, Integer)
+        Dim added, updated, removed As Integer
+        ' Each pass takes the nodes at the top or whose parent is done; a node whose parent never
+        ' comes is left out.
+        Do
+            Dim ready As List(Of Dictionary(Of String, Object)) = pending.Where(Function(n) n("parentId") Is Nothing OrElse ids.ContainsKey(CStr(n("parentId")))).ToList()
+            If ready.Count = 0 Then Exit Do
+            For Each node As Dictionary(Of String, Object) In ready
+                pending.Remove(node)
+                Dim existing As ws.ItemCategory = categories.FirstOrDefault(Function(c) c.Remote_Code = CStr(node("id")))
+                Dim category As ws.ItemCategory = If(existing Is Nothing, New ws.ItemCategory, DeepCloneHelper.DeepClone(existing))
+                category.Remote_Code = CStr(node("id"))
+                category.Name = node("name")
+                category.Description = node("description")
+                category.ParentID = If(node("parentId") Is Nothing, 0, ids(CStr(node("parentId"))))
+                category.Status = ws.Status.Active
+                If existing Is Nothing Then
+                    category.Modified = Now.ToUniversalTime
+                    category.ID = MyWebService.PelleNia.InsertItemCategory(category)
+                    added += 1
+                ElseIf HasItemCategoryChanged(existing, category) Then
+                    category.Modified = Now.ToUniversalTime
+                    MyWebService.PelleNia.UpdateItemCategory(category)
+                    updated += 1
+                End If
+                MyWebService.Reload()
+                ids(category.Remote_Code) = category.ID
+            Next
+        Loop
+
+        For Each category As ws.ItemCategory In categories
+            If category.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(category.Remote_Code) AndAlso Not ids.ContainsKey(category.Remote_Code) Then
+                category.Status = ws.Status.Inactive
+                category.Modified = Now.ToUniversalTime
+                MyWebService.PelleNia.UpdateItemCategory(category)
+                MyWebService.Reload()
+                removed += 1
+            End If
+        Next
+
+        Dim summary As String = "Item categories added: " & added & ", updated: " & updated & ", removed: " & removed
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, summary))
+        MyWebService.PelleNia.InsertLog("UploadItemCategories", summary, My.Computer.Name, MyWebService.UserID)
+        MyWebService.Reload()
+    End Sub
+
+    ''' <summary>
+    ''' Fishbowl products become PelleNia items, one per product and PelleNia location, read a page
+    ''' at a time by GetFishbowlProductsAsync; then the new items are inserted, the changed ones
+    ''' updated with their stock change recorded, the items of inactive products and of removed
+    ''' locations set to status 1, and the images uploaded unless SkipItemImages.
+    ''' </summary>
+    Private Sub GetProducts()
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Downloading existing item list from PelleNia"))
+        Dim PelleNiaProducts As New Dictionary(Of String, ws.Item)
+        For Each item As ws.Item In MyWebService.PelleNia.GetItems()
+            Dim key As String = item.Remote_Code & "," & item.ItemLocationID
+            If Not PelleNiaProducts.ContainsKey(key) Then PelleNiaProducts.Add(key, item)
+        Next
+        MyWebService.Reload()
+        ' Keyed by the Fishbowl location group id and category node id, which are their Remote_Codes.
+        Dim PelleNiaLocations As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemLocations().
+            Where(Function(l) l.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(l.Remote_Code)).ToDictionary(Function(l) l.Remote_Code, Function(l) l.ID)
+        MyWebService.Reload()
+        Dim PelleNiaCategories As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemCategories().
+            Where(Function(c) c.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(c.Remote_Code)).ToDictionary(Function(c) c.Remote_Code, Function(c) c.ID)
+        MyWebService.Reload()
+        Dim CustomFields As List(Of ws.CustomFields) = MyWebService.PelleNia.GetCustomFieldsForSync(Nothing, New Date(2000, 1, 1)).Where(Function(f) f.Table_Name = "Item").ToList()
+        MyWebService.Reload()
+
+        ' Each Fishbowl tax rate gets the PelleNia tax code with its id as Remote_Code, else the
+        ' code for no tax (a 0 rate) or for Fishbowl's default rate.
+        Dim taxCodes As New List(Of ws.TaxCode)(MyWebService.PelleNia.GetTaxCodes())
+        MyWebService.Reload()
+        Dim defaultTaxCode As ws.TaxCode = GetFishbowlDefaultTaxRate(taxCodes)
+        Dim pelleNiaAndFbTaxCodeDict As New Dictionary(Of Integer, Integer)
+        Dim productCount As Integer
+        Dim fishbowl As New FishbowlAPI
+        fishbowl.LoadAllCredentialsFromSettings()
+        fishbowl.OpenConnection()
+        Try
+            For Each rate As Dictionary(Of String, Object) In ReadFishbowlRows(fishbowl.Connection, "SELECT id, rate FROM taxrate")
+                Dim code As ws.TaxCode = GetTaxCodeByRemoteCode(taxCodes, CStr(rate("id")))
+                If code Is Nothing Then code = If(CDbl(rate("rate")) = 0, GetNoneTaxCode(taxCodes), defaultTaxCode)
+                pelleNiaAndFbTaxCodeDict(CInt(rate("id"))) = code.ID
+            Next
+            productCount = CInt(ReadFishbowlRows(fishbowl.Connection, "SELECT COUNT(*) AS products FROM product WHERE kitFlag = 0")(0)("products"))
+        Finally
+            fishbowl.CloseConnection()
+        End Try
+
+        Const Limit As Integer = 100
+        Dim PelleNiaUploadList As New List(Of PelleNiaProductUpload)
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarMax, (productCount + Limit - 1) \ Limit))
+        For Offset As Integer = 0 To productCount - 1 Step Limit
+            BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Checking Fishbowl products " & Offset + 1 & " to " & Math.Min(Offset + Limit, productCount) & " of " & productCount))
+            GetFishbowlProductsAsync(PelleNiaUploadList, Offset, Limit, pelleNiaAndFbTaxCodeDict, PelleNiaProducts, PelleNiaLocations, PelleNiaCategories, CustomFields).GetAwaiter().GetResult()
+            BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarValue, Offset \ Limit + 1))
+        Next
+
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarMax, PelleNiaUploadList.Count))
+        Dim added, updated, removed As Integer
+        For i As Integer = 0 To PelleNiaUploadList.Count - 1
+            Dim upload As PelleNiaProductUpload = PelleNiaUploadList(i)
+            BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading items " & i + 1 & " of " & PelleNiaUploadList.Count))
+            upload.Product.Modified = Date.UtcNow
+            upload.Product.ModifiedUserID = MyWebService.UserID
+            If upload.UploadType = "Insert" Then
+                upload.PelleNiaProductId = MyWebService.PelleNia.InsertItem(upload.Product)
+                added += 1
+            Else
+                MyWebService.PelleNia.UpdateItem(upload.Product)
+                If upload.UploadType = "Delete" Then removed += 1 Else updated += 1
+            End If
+            MyWebService.Reload()
+            If upload.StockHistory IsNot Nothing Then InsertItemStockHistory(upload.PelleNiaProductId, upload.StockHistory.Quantity)
+            BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarValue, i + 1))
+        Next
+        DeleteItemInRemovedLocations()
+
+        Dim summary As String = "Items added: " & added & ", updated: " & updated & ", removed: " & removed
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, summary))
+        MyWebService.PelleNia.InsertLog("GetProducts", summary, My.Computer.Name, MyWebService.UserID)
+        MyWebService.Reload()
+
+        If Not My.Settings.SkipItemImages Then
+            UpdateProductImageFromDatabase(PelleNiaUploadList.Where(Function(u) u.UploadType <> "Delete").ToList())
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The PelleNia tax code for no tax: the first active one at 0 %, added as "None" when there is
+    ''' none.
+    ''' </summary>
+    Private Function GetNoneTaxCode(ByRef JTaxCodes As List(Of ws.TaxCode)) As ws.TaxCode
+        Dim none As ws.TaxCode = JTaxCodes.FirstOrDefault(Function(t) t.Percentage = 0 AndAlso t.Status = ws.Status.Active)
+        If none Is Nothing Then
+            none = New ws.TaxCode With {.Name = "None", .Percentage = 0, .Status = ws.Status.Active, .Modified = Now.ToUniversalTime}
+            none.ID = MyWebService.PelleNia.InsertTaxCode(none)
+            MyWebService.Reload()
+            JTaxCodes.Add(none)
+        End If
+        Return none
+    End Function
+
+    ''' <summary>
+    ''' Linear scan that returns the first tax code with this code, like GetCustomerByRemoteCode.
+    ''' </summary>
+    Private Function GetTaxCodeByRemoteCode(ByRef JTaxCodes As List(Of ws.TaxCode), ByVal remote_code As String) As ws.TaxCode
+        Return JTaxCodes.FirstOrDefault(Function(t) t.Remote_Code = remote_code)
+    End Function
+
+    ''' <summary>
+    ''' The image scaled down to fit within maxWidth by maxHeight, keeping its proportions; a
+    ''' smaller image is returned as it is.
+    ''' </summary>
+    Private Function ResizeImage(ByVal img As Image, ByVal maxWidth As Integer, ByVal maxHeight As Integer) As Image
+        Dim scale As Double = Math.Min(maxWidth / img.Width, maxHeight / img.Height)
+        If scale >= 1 Then Return img
+        Return New Bitmap(img, CInt(img.Width * scale), CInt(img.Height * scale))
+    End Function
+
+    Private Function ImageToBytesJPG(ByVal img As Image) As Byte()
+        Using stream As New IO.MemoryStream
+            img.Save(stream, Imaging.ImageFormat.Jpeg)
+            Return stream.ToArray()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The part's standard cost of each product, batched like GetAverageCostForProductAsync and
+    ''' converted to the product unit as GetStandardCostForProduct does.
+    ''' </summary>
+    Private Async Function GetStandardCostForProductsAsync(ByVal ProductIds As List(Of Integer)) As Task(Of Dictionary(Of Integer, Double))
+        Return Await GetCostForProductsAsync("STDCOST", "", ProductIds)
+    End Function
+
+    ''' <summary>
+    ''' The cost from the vendor part bought from last for each product, batched like
+    ''' GetDefaultVendorCostForProductAsync and converted as GetLastCostForProduct does.
+    ''' </summary>
+    Private Async Function GetLastCostForProductsAsync(ByVal ProductIds As List(Of Integer)) As Task(Of Dictionary(Of Integer, Double))
+        Return Await GetCostForProductsAsync("LASTCOST", "left join vendorparts on vendorparts.id = (select id from vendorparts where partid = product.partid order by lastdate desc limit 1)", ProductIds)
+    End Function
+
+    ''' <summary>
+    ''' One cost column per product, converted from the part unit to the product unit; what was read
+    ''' before an error is returned and the error logged.
+    ''' </summary>
+    Private Async Function GetCostForProductsAsync(ByVal costColumn As String, ByVal costJoin As String, ByVal ProductIds As List(Of Integer)) As Task(Of Dictionary(Of Integer, Double))
+        Dim Query As String = $"SELECT Product.Id as ProductId,
+                                CASE When (part.uomid = product.uomid) Then
+                                    ROUND(ifnull({costColumn},0),4)
+                                Else
+                                    ifnull(ROUND({costColumn} / (multiplier.multiply / multiplier.factor),4),0)
+                                End As Cost
+                                FROM product
+                                {costJoin}
+                                left join part on part.id = product.partid
+                                Left Join uomconversion multiplier on multiplier.id = (Select id from uomconversion where fromuomid = part.uomid And touomid = product.uomid)
+                                where product.id in ({String.Join(",", ProductIds)})"
+        Dim Costs As New Dictionary(Of Integer, Double)
+        Using MyConnection As New MySqlConnection(MyConnectionString)
+            Try
+                Await MyConnection.OpenAsync()
+                Using reader As MySqlDataReader = New MySqlCommand(Query, MyConnection).ExecuteReader()
+                    While Await reader.ReadAsync()
+                        Costs.Add(reader(0), CDbl(reader(1)))
+                    End While
+                End Using
+            Catch ex As Exception
+                MyWebService.PelleNia.InsertLog("Error - Get" & costColumn, ex.Message & " || " & ex.StackTrace, My.Computer.Name, MyWebService.UserID)
+                MyWebService.Reload()
+            End Try
+        End Using
+        Return Costs
+    End Function
+
+    ''' <summary>
+    ''' The PelleNia category for products outside the product tree, added when it is missing.
+    ''' </summary>
+    Private Function GetUncategorisedItemCategoryID() As Integer
+        Dim category As ws.ItemCategory = MyWebService.PelleNia.GetItemCategoryByName("Uncategorised")
+        MyWebService.Reload()
+        If category IsNot Nothing Then Return category.ID
+        Dim id As Integer = MyWebService.PelleNia.InsertItemCategory(New ws.ItemCategory With {.Name = "Uncategorised", .Status = ws.Status.Active, .Modified = Now.ToUniversalTime})
+        MyWebService.Reload()
+        Return id
+    End Function
+
+    ''' <summary>
+    ''' Queues the active PelleNia items of inactive Fishbowl products, in every location, to be set
+    ''' to status 1.
+    ''' </summary>
+    Private Sub AddDeletedItemsToList(ByVal InactiveProductIds As List(Of Integer), ByVal PelleNiaUploadList As List(Of PelleNiaProductUpload))
+        If InactiveProductIds.Count = 0 Then Exit Sub
+        Dim codes As List(Of String) = InactiveProductIds.Select(Function(id) CStr(id)).ToList()
+        For Each item As ws.Item In MyWebService.PelleNia.GetItems()
+            If item.Status = ws.Status.Active AndAlso codes.Contains(item.Remote_Code) Then
+                item.Status = ws.Status.Inactive
+                PelleNiaUploadList.Add(New PelleNiaProductUpload With {.Product = item, .ProductRemoteCode = item.Remote_Code, .PelleNiaLocation = item.ItemLocationID, .PelleNiaProductId = item.ID, .UploadType = "Delete"})
+            End If
+        Next
+        MyWebService.Reload()
+    End Sub
+
+    ''' <summary>
+    ''' Queues an item for each active product in each PelleNia location: new ones to insert and
+    ''' those HasItemChanged finds changed to update, with the stock change as stock history. The
+    ''' cost is the first of the average, default vendor, last and standard costs that is set.
+    ''' </summary>
+    Private Sub CheckFishbowlProductsAgainstPelleNia(ByVal PelleNiaUploadList As List(Of PelleNiaProductUpload), ByVal ProductIds As List(Of Integer), ByVal ProductInformation As Dictionary(Of Integer, FishbowlProductInfo), ByVal AverageCostOfProducts As Dictionary(Of Integer, Double), ByVal DefaultVendorCosts As Dictionary(Of Integer, Double), ByVal LastCosts As Dictionary(Of Integer, Double), ByVal StandardCosts As Dictionary(Of Integer, Double), ByVal FishbowlInventoryInLocations As Dictionary(Of String, FishbowlProductInLocation), ByVal PelleNiaProducts As Dictionary(Of String, ws.Item), ByVal PelleNiaLocations As Dictionary(Of String, Integer), ByVal PelleNiaCategories As Dictionary(Of String, Integer), ByVal pelleNiaAndFbTaxCodeDict As Dictionary(Of Integer, Integer), ByVal CustomFields As List(Of ws.CustomFields), ByVal UncategorisedID As Integer)
+        Dim taxPercentages As Dictionary(Of Integer, Double) = MyWebService.PelleNia.GetTaxCodes().ToDictionary(Function(t) t.ID, Function(t) t.Percentage)
+        MyWebService.Reload()
+        Dim mapping As Specialized.StringCollection = If(My.Settings.CustomFieldMapping, New Specialized.StringCollection)
+
+        For Each productId As Integer In ProductIds
+            Dim info As FishbowlProductInfo = ProductInformation(productId)
+            Dim customValues As Linq.JObject = If(String.IsNullOrEmpty(info.CustomFields), New Linq.JObject, Linq.JObject.Parse(info.CustomFields))
+            Dim cost As Double = {AverageCostOfProducts, DefaultVendorCosts, LastCosts, StandardCosts}.
+                Select(Function(costs) If(costs.ContainsKey(productId), costs(productId), 0)).FirstOrDefault(Function(c) c <> 0)
+            Dim taxCodeID As Integer = If(pelleNiaAndFbTaxCodeDict.ContainsKey(info.TaxId), pelleNiaAndFbTaxCodeDict(info.TaxId), 0)
+            Dim price As Decimal = info.ProductPrice
+            If My.Settings.UseTaxInclusivePricing AndAlso taxPercentages.ContainsKey(taxCodeID) Then
+                price = Math.Round(price * CDec(1 + taxPercentages(taxCodeID) / 100), 4)
+            End If
+
+            For Each location As KeyValuePair(Of String, Integer) In PelleNiaLocations
+                If My.Settings.SkipItemsNotInLocations AndAlso Not IsPartInLocationGroup(GetPartID(productId), location.Key) Then Continue For
+                Dim key As String = productId & "," & location.Value
+                Dim stock As FishbowlProductInLocation = Nothing
+                FishbowlInventoryInLocations.TryGetValue(key, stock)
+                Dim existing As ws.Item = Nothing
+                PelleNiaProducts.TryGetValue(key, existing)
+
+                Dim item As ws.Item = If(existing Is Nothing, New ws.Item, DeepCloneHelper.DeepClone(existing))
+                item.Remote_Code = CStr(productId)
+                item.Code = info.ProductNumber
+                item.Name = info.Description
+                item.Description = info.Details
+                item.WatchoutNotes = info.AlertNote
+                item.Barcode = info.Barcode
+                item.Unit_Of_Sale = info.UoMCode
+                If existing Is Nothing OrElse My.Settings.OverwritePelleNiaBaseUnitQTy Then item.Sales_Units = 1
+                item.Sales_Unit_Price = price
+                item.TaxCodeID = taxCodeID
+                item.ItemCategoryID = If(PelleNiaCategories.ContainsKey(CStr(info.ProductCategoryId)), PelleNiaCategories(CStr(info.ProductCategoryId)), UncategorisedID)
+                item.ItemLocationID = location.Value
+                item.Status = ws.Status.Active
+                item.Cost = CDec(cost)
+                item.In_Stock = If(stock Is Nothing, 0D, If(My.Settings.InStock = 1, stock.QtyAvailable, stock.QtyOnHand))
+                SetMappedCustomFields(item, mapping, CustomFields, Function(id) customValues(id)?("value"))
+
+                Dim difference As Decimal = item.In_Stock.Value - If(existing?.In_Stock, 0D)
+                Dim history As ws.ItemStockHistory = If(difference <> 0, New ws.ItemStockHistory With {.Quantity = difference}, Nothing)
+                If existing Is Nothing Then
+                    PelleNiaUploadList.Add(New PelleNiaProductUpload With {.Product = item, .ProductRemoteCode = item.Remote_Code, .PelleNiaLocation = location.Value, .StockHistory = history, .UploadType = "Insert"})
+                ElseIf HasItemChanged(existing, item) Then
+                    PelleNiaUploadList.Add(New PelleNiaProductUpload With {.Product = item, .ProductRemoteCode = item.Remote_Code, .PelleNiaLocation = location.Value, .StockHistory = history, .UploadType = "Update", .PelleNiaProductId = existing.ID})
+                End If
+            Next
+        Next
+    End Sub
 
     ''' <summary>
     ''' The web service's users, read afresh.

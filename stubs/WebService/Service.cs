@@ -1,6 +1,7 @@
 // Stand-in for the remote integration web service, made for this project; it is not the real service.
 // The in-memory data (loaded from the JSON seed) and the operations: the login checks, TestIntegration,
-// InsertLog, and a generic handler that serves Get/Insert/Update operations by naming convention.
+// InsertLog, the few reads the convention cannot serve (sales by status, customers with addresses, item
+// images by item), and a generic handler that serves Get/Insert/Update operations by naming convention.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -132,6 +133,8 @@ namespace WebService
                 case "InsertLog":
                     Log.Add(new LogEntry { Time = DateTime.UtcNow, Name = (string)args[0], Message = (string)args[1], ComputerName = (string)args[2], UserID = (int?)args[3] ?? 0 });
                     return new object[0];
+                case "GetItemImagesByItemID":
+                    return One(Records(typeof(ItemImage)).Cast<ItemImage>().Where(i => i.ItemID == (int)args[0]).ToArray());
                 case "GetCustomersWithAddresses":
                     var customers = Records(typeof(Customer)).Cast<Customer>().ToArray();
                     foreach (var customer in customers)
@@ -164,10 +167,11 @@ namespace WebService
 
             if (name.StartsWith("Get") && Names(name.Substring(3), record))
             {
-                if (element != null && name.EndsWith("ForSync") && string.Join(",", parameters.Select(p => p.Name)) == "excludeList,lastSync")
+                string names = string.Join(",", parameters.Select(p => p.Name));
+                if (element != null && name.EndsWith("ForSync") && (names == "excludeList,lastSync" || names == "lastSync"))
                 {
-                    var exclude = (int[])args[0] ?? new int[0];
-                    var since = (DateTime?)args[1] ?? DateTime.MinValue;
+                    var exclude = (parameters.Length == 2 ? (int[])args[0] : null) ?? new int[0];
+                    var since = (DateTime?)args[parameters.Length - 1] ?? DateTime.MinValue;
                     return One(ToArray(element, Records(element).Where(r =>
                         !exclude.Contains(Id(r)) && (Modified(r) == null || Modified(r) >= since))));
                 }
@@ -226,9 +230,10 @@ namespace WebService
             return value == default(DateTime) ? null : value;
         }
 
-        /// <summary>Stamps an inserted or updated record's Modified date, where the type has one.</summary>
+        /// <summary>Stamps an inserted or updated record's Modified date, where the type has one, and an image's size.</summary>
         static void Touch(object record)
         {
+            if (record is ItemImage image) image.File_Size = image.File_Data?.Length ?? 0;
             var property = record.GetType().GetProperty("Modified");
             if (property != null && (property.PropertyType == typeof(DateTime) || property.PropertyType == typeof(DateTime?)))
                 property.SetValue(record, DateTime.UtcNow);

@@ -335,7 +335,7 @@ CREATE TABLE product (
     kitFlag       TINYINT(1) NOT NULL DEFAULT 0,
     sellableInOtherUoms TINYINT(1) NOT NULL DEFAULT 0,
     defaultSoItemType INT NOT NULL DEFAULT 10, -- -> soitemtype
-    activeFlag    TINYINT(1) NOT NULL DEFAULT 1,
+    activeFlag    TINYINT NOT NULL DEFAULT 1,  -- read as a number (= 1), not as a TINYINT(1) boolean
     customFields  TEXT NOT NULL DEFAULT '{}' CHECK (JSON_VALID(customFields)),
     dateCreated   DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
     dateLastModified DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP ON UPDATE CURRENT_TIMESTAMP,

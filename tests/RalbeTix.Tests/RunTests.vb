@@ -194,4 +194,74 @@ Public Class RunTests
             Close(main)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub CategoryStepBuildsTheTreeUpdatesRenamedAndRetiresRemovedNodes()
+        Dim main = StartProgram()
+        Dim byCode = Function(code As String) MyWebService.PelleNia.GetItemCategoryByRemote_Code(code)
+        Try
+            Query(main, "INSERT INTO producttree (id, name, description, parentId) VALUES (10, 'Seasonal', 'Limited lines', 3)")
+            RunStep(main, "UploadItemCategories")
+            Dim root = byCode("1"), coffee = byCode("3"), seasonal = byCode("10")
+            Assert.Equal({0, root.ID, coffee.ID}, {root.ParentID, coffee.ParentID, seasonal.ParentID})
+
+            Query(main, "UPDATE producttree SET name = 'Seasonal Lines' WHERE id = 10")
+            RunStep(main, "UploadItemCategories")
+            Assert.Equal("Seasonal Lines", byCode("10").Name)
+            Assert.Equal(coffee.Modified, byCode("3").Modified)
+
+            Query(main, "DELETE FROM producttree WHERE id = 10")
+            RunStep(main, "UploadItemCategories")
+            Assert.Equal(1, byCode("10").Status)
+        Finally
+            Close(main)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProductStepMakesAnItemPerProductAndLocationAndUpdatesOnlyChanges()
+        Dim main = StartProgram()
+        Settings.InStock = 0
+        Settings.SkipItemsNotInLocations = True
+        Settings.SkipItemImages = False
+        Settings.UseTaxInclusivePricing = False
+        Settings.CustomFieldMapping = New Specialized.StringCollection From {"1,1"}
+        Try
+            If MyWebService.PelleNia.GetItemLocationByRemote_Code("2") Is Nothing Then
+                MyWebService.PelleNia.InsertItemLocation(New ws.ItemLocation With {.Name = "Showroom", .Remote_Code = "2", .Status = 0})
+            End If
+            Dim warehouse = MyWebService.PelleNia.GetItemLocationByRemote_Code("1").ID
+            Dim showroom = MyWebService.PelleNia.GetItemLocationByRemote_Code("2").ID
+            Dim item = Function(product As String, location As Integer) MyWebService.PelleNia.GetItemByRemote_CodeAndItemLocationID(product, location)
+            RunStep(main, "UploadItemCategories")
+            RunStep(main, "GetProducts")
+
+            Dim cup = item("1", warehouse)
+            Assert.Equal({"Espresso Cup 90ml", "White"}, {cup.Name, cup.Custom_Text_9})
+            Assert.Equal({4.95D, 120D, 2.45D}, {cup.Sales_Unit_Price, cup.In_Stock.Value, cup.Cost.Value})
+            Assert.Equal(MyWebService.PelleNia.GetItemCategoryByRemote_Code("2").ID, cup.ItemCategoryID)
+            Assert.Equal(MyWebService.PelleNia.GetTaxCodeByRemote_Code("1").ID, cup.TaxCodeID)
+            Assert.Equal(24D, item("1", showroom).In_Stock.Value)
+            Assert.Single(MyWebService.PelleNia.GetItemImagesByItemID(cup.ID, False))
+            Assert.Null(item("5", warehouse))
+            Assert.Equal(MyWebService.PelleNia.GetItemCategoryByName("Uncategorised").ID, item("5", showroom).ItemCategoryID)
+            Assert.Equal(1, item("4", warehouse).Status)
+            Assert.Null(item("6", warehouse))
+
+            Dim beans = item("2", warehouse)
+            Dim started = Now.ToUniversalTime().AddSeconds(-1)
+            Query(main, "UPDATE product SET price = 5.25 WHERE id = 1")
+            Query(main, "UPDATE qtyinventorytotals SET qtyOnHand = 110 WHERE partId = 1 AND locationGroupId = 1")
+            RunStep(main, "GetProducts")
+            Assert.Equal({5.25D, 110D}, {item("1", warehouse).Sales_Unit_Price, item("1", warehouse).In_Stock.Value})
+            Assert.Equal(beans.Modified, item("2", warehouse).Modified)
+            Assert.Equal(-10.0, MyWebService.PelleNia.GetItemStockHistoriesForSync(started).Single(Function(h) h.ItemID = cup.ID).Quantity)
+
+            Settings.InStock = 1
+            RunStep(main, "GetProducts")
+            Assert.Equal(98D, item("1", warehouse).In_Stock.Value)
+        Finally
+            Close(main)
+        End Try
+    End Sub
 End Class
