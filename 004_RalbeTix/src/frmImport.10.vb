@@ -6,17 +6,6 @@ Imports SDK = CALDERIX.Fishbowl.Client.Models.XML
 Partial Public Class frmImport
     Inherits Form
 
-#Region "Integration steps written by later issues"
-    Private Sub UploadItemPrices()
-        Throw New NotImplementedException("UploadItemPrices is written in issue 8/8.")
-    End Sub
-
-    Private Sub UploadDiscounts()
-        Throw New NotImplementedException("UploadDiscounts is written in issue 8/8.")
-    End Sub
-
-#End Region
-
     ''' <summary>
     ''' Imports the PelleNia sales in the Get_JobStatusID status as Fishbowl sales orders. A customer
     ''' not in Fishbowl yet is added first. An imported sale gets the Fishbowl order's id
@@ -722,6 +711,166 @@ Partial Public Class frmImport
             Next
         Next
     End Sub
+
+    ''' <summary>
+    ''' Fishbowl pricing rules that price one product become PelleNia discounts keyed by Remote_Code =
+    ''' the rule id, with a price-change line for the product's PelleNia item and each of its copies
+    ''' in other locations.
+    ''' </summary>
+    Private Sub UploadItemPrices()
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading item prices"))
+        Dim saved As Integer
+        For Each rule As Dictionary(Of String, Object) In ReadPricingRules().Where(Function(r) CInt(r("productInclTypeId")) = 2 AndAlso {10, 20, 30}.Contains(CInt(r("paTypeId"))))
+            Dim item As ws.Item = MyWebService.PelleNia.GetItemByRemote_Code(CStr(rule("productInclId")))
+            MyWebService.Reload()
+            If item Is Nothing Then Continue For
+            Dim price As Double
+            Select Case CInt(rule("paTypeId"))
+                Case 10 : price = GetItemPrice(item.Sales_Unit_Price, ws.Discount_Type.ByPercentage, CDbl(rule("paPercent")) * 100)
+                Case 20 : price = GetItemPrice(item.Sales_Unit_Price, ws.Discount_Type.ByAmount, CDbl(rule("paAmount")))
+                Case 30 : price = GetItemPrice(item.Sales_Unit_Price, ws.Discount_Type.ByPriceChange, CDbl(rule("paAmount")))
+            End Select
+
+            Dim existing As ws.Discount = Nothing
+            Dim discount As ws.Discount = GetRuleDiscount(rule, existing)
+            For Each itemID As Integer In {item.ID}.Concat(If(GetRelatedItemIds(item.ID), New Integer() {}))
+                Dim line As ws.DiscountItem = If(discount.DiscountItems.FirstOrDefault(Function(l) l.ItemID = itemID), New ws.DiscountItem)
+                SetDiscountItemValues(discount, line, itemID, price)
+                SetDiscountScope(line, rule)
+            Next
+            If SaveDiscount(existing, discount) Then saved += 1
+        Next
+
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, "Item prices added or updated: " & saved))
+        MyWebService.PelleNia.InsertLog("UploadItemPrices", "Added or updated: " & saved, My.Computer.Name, MyWebService.UserID)
+        MyWebService.Reload()
+    End Sub
+
+    ''' <summary>
+    ''' Fishbowl pricing rules on a product-tree node (the rules GetFishbowlGroupId looks for) or on
+    ''' all products, by percentage or amount, become PelleNia discounts with one line on the node's
+    ''' category (category 0 for all products); then the discounts whose rule is gone are set to
+    ''' status 1.
+    ''' </summary>
+    Private Sub UploadDiscounts()
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading discounts"))
+        Dim rules As List(Of Dictionary(Of String, Object)) = ReadPricingRules()
+        Dim categories As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemCategories().
+            Where(Function(c) c.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(c.Remote_Code)).ToDictionary(Function(c) c.Remote_Code, Function(c) c.ID)
+        MyWebService.Reload()
+
+        Dim saved, removed As Integer
+        For Each rule As Dictionary(Of String, Object) In rules.Where(Function(r) {1, 3}.Contains(CInt(r("productInclTypeId"))) AndAlso {10, 20}.Contains(CInt(r("paTypeId"))))
+            Dim categoryID As Integer = 0
+            If CInt(rule("productInclTypeId")) = 3 AndAlso Not categories.TryGetValue(CStr(rule("productInclId")), categoryID) Then Continue For
+            Dim existing As ws.Discount = Nothing
+            Dim discount As ws.Discount = GetRuleDiscount(rule, existing)
+            Dim line As ws.DiscountItem = discount.DiscountItems.FirstOrDefault()
+            If line Is Nothing Then
+                line = New ws.DiscountItem
+                discount.DiscountItems = {line}
+            End If
+            line.ItemCategoryID = categoryID
+            line.ItemID = 0
+            line.Use_Related_Items = False
+            line.Status = ws.Status.Active
+            If CInt(rule("paTypeId")) = 10 Then
+                line.Discount_Type = ws.Discount_Type.ByPercentage
+                line.Discount_Value = CDec(rule("paPercent")) * 100
+            Else
+                line.Discount_Type = ws.Discount_Type.ByAmount
+                line.Discount_Value = CDec(rule("paAmount"))
+            End If
+            SetDiscountScope(line, rule)
+            If SaveDiscount(existing, discount) Then saved += 1
+        Next
+
+        Dim ruleIDs As List(Of String) = rules.Select(Function(r) CStr(r("id"))).ToList()
+        For Each discount As ws.Discount In MyWebService.PelleNia.GetDiscounts(True)
+            If discount.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(discount.Remote_Code) AndAlso Not ruleIDs.Contains(discount.Remote_Code) Then
+                discount.Status = ws.Status.Inactive
+                MyWebService.PelleNia.UpdateDiscount(discount)
+                removed += 1
+            End If
+        Next
+        MyWebService.Reload()
+
+        Dim summary As String = "Discounts added or updated: " & saved & ", removed: " & removed
+        BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, summary))
+        MyWebService.PelleNia.InsertLog("UploadDiscounts", summary, My.Computer.Name, MyWebService.UserID)
+        MyWebService.Reload()
+    End Sub
+
+    ''' <summary>
+    ''' Fishbowl's pricing rules that are active, applied and within their dates, with the name of a
+    ''' rule's customer group and the PelleNia ID of its customer ("customerID"). A rule for a group
+    ''' outside CustomerAccountGroupIDs (when it is set), or for a customer not in PelleNia, is left
+    ''' out.
+    ''' </summary>
+    Private Function ReadPricingRules() As List(Of Dictionary(Of String, Object))
+        Dim fishbowl As New FishbowlAPI
+        fishbowl.LoadAllCredentialsFromSettings()
+        fishbowl.OpenConnection()
+        Dim rules As List(Of Dictionary(Of String, Object))
+        Try
+            rules = ReadFishbowlRows(fishbowl.Connection,
+                "SELECT pricingrule.*, accountgroup.name AS groupName FROM pricingrule " &
+                "LEFT JOIN accountgroup ON accountgroup.id = pricingrule.customerInclId AND pricingrule.customerInclTypeId = 3 " &
+                "WHERE pricingrule.isActive = 1 AND pricingrule.paApplies = 1 AND (pricingrule.dateApplies = 0 OR CURRENT_TIMESTAMP BETWEEN pricingrule.dateBegin AND pricingrule.dateEnd)")
+        Finally
+            fishbowl.CloseConnection()
+        End Try
+
+        Dim groupIDs As String() = Split(My.Settings.CustomerAccountGroupIDs, ",")
+        Return rules.Where(Function(rule)
+                               If CInt(rule("customerInclTypeId")) = 2 Then
+                                   Dim customer As ws.Customer = MyWebService.PelleNia.GetCustomerByRemote_Code(CStr(rule("customerInclId")))
+                                   MyWebService.Reload()
+                                   rule("customerID") = If(customer Is Nothing, 0, customer.ID)
+                                   Return customer IsNot Nothing
+                               End If
+                               Return CInt(rule("customerInclTypeId")) <> 3 OrElse My.Settings.CustomerAccountGroupIDs.Length = 0 OrElse groupIDs.Contains(CStr(rule("customerInclId")))
+                           End Function).ToList()
+    End Function
+
+    ''' <summary>
+    ''' The rule's discount (a copy, to compare with existing), or a new one.
+    ''' </summary>
+    Private Function GetRuleDiscount(ByVal rule As Dictionary(Of String, Object), ByRef existing As ws.Discount) As ws.Discount
+        existing = MyWebService.PelleNia.GetDiscountByRemote_Code(CStr(rule("id")))
+        MyWebService.Reload()
+        Dim discount As ws.Discount = If(existing Is Nothing, New ws.Discount With {.Remote_Code = CStr(rule("id"))}, DeepCloneHelper.DeepClone(existing))
+        discount.Status = ws.Status.Active
+        If discount.DiscountItems Is Nothing Then discount.DiscountItems = New ws.DiscountItem() {}
+        Return discount
+    End Function
+
+    ''' <summary>
+    ''' Limits a discount line to the rule's customers (one customer, one customer group by name, or
+    ''' all) and, when the rule has them, its quantities.
+    ''' </summary>
+    Private Sub SetDiscountScope(ByVal line As ws.DiscountItem, ByVal rule As Dictionary(Of String, Object))
+        line.CustomerID = If(CInt(rule("customerInclTypeId")) = 2, rule("customerID"), 0)
+        line.Customer_Discount_Group = If(CInt(rule("customerInclTypeId")) = 3, rule("groupName"), Nothing)
+        line.Quantity = If(CBool(rule("qtyApplies")), If(rule("qtyMin"), 0D), 0D)
+        line.Max_Quantity = If(CBool(rule("qtyApplies")), If(rule("qtyMax"), 0D), 0D)
+    End Sub
+
+    ''' <summary>
+    ''' Inserts a new discount, or updates one that differs from what the web service has; True when
+    ''' something was sent.
+    ''' </summary>
+    Private Function SaveDiscount(ByVal existing As ws.Discount, ByVal discount As ws.Discount) As Boolean
+        If existing Is Nothing Then
+            MyWebService.PelleNia.InsertDiscount(discount)
+        ElseIf JsonConvert.SerializeObject(discount) <> JsonConvert.SerializeObject(existing) Then
+            MyWebService.PelleNia.UpdateDiscount(discount)
+        Else
+            Return False
+        End If
+        MyWebService.Reload()
+        Return True
+    End Function
 
     ''' <summary>
     ''' The web service's users, read afresh.

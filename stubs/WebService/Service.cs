@@ -1,7 +1,7 @@
 // Stand-in for the remote integration web service, made for this project; it is not the real service.
 // The in-memory data (loaded from the JSON seed) and the operations: the login checks, TestIntegration,
 // InsertLog, the few reads the convention cannot serve (sales by status, customers with addresses, item
-// images by item), and a generic handler that serves Get/Insert/Update operations by naming convention.
+// images by item, related items, all discounts), and a generic handler that serves Get/Insert/Update operations by naming convention.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -135,6 +135,12 @@ namespace WebService
                     return new object[0];
                 case "GetItemImagesByItemID":
                     return One(Records(typeof(ItemImage)).Cast<ItemImage>().Where(i => i.ItemID == (int)args[0]).ToArray());
+                // An item's copies in other locations: the other items of its product (Remote_Code).
+                case "GetRelatedItemIDs":
+                    var item = Records(typeof(Item)).Cast<Item>().FirstOrDefault(i => i.ID == (int)args[0]);
+                    return One(Records(typeof(Item)).Cast<Item>().Where(i => item != null && i != item && i.Remote_Code == item.Remote_Code).Select(i => i.ID).ToArray());
+                case "GetDiscounts":
+                    return One(Records(typeof(Discount)).Cast<Discount>().ToArray());
                 case "GetCustomersWithAddresses":
                     var customers = Records(typeof(Customer)).Cast<Customer>().ToArray();
                     foreach (var customer in customers)
@@ -196,6 +202,7 @@ namespace WebService
                 idProperty?.SetValue(value, id);
                 type.GetProperty("CompanyID")?.SetValue(value, user.CompanyID);
                 Touch(value);
+                NumberLines(value);
                 list.Add(value);
                 return result == typeof(int) ? One(id) : result == type ? One(value) : result == typeof(bool) ? One(true) : null;
             }
@@ -206,11 +213,24 @@ namespace WebService
                 {
                     type.GetProperty("CompanyID")?.SetValue(value, user.CompanyID);
                     Touch(value);
+                    NumberLines(value);
                     list[index] = value;
                 }
                 return result == typeof(bool) ? One(index >= 0) : result == type ? One(index >= 0 ? value : null) : null;
             }
             return null;
+        }
+
+        /// <summary>Gives a discount's new lines their own IDs, as the service's database would.</summary>
+        void NumberLines(object record)
+        {
+            if (!(record is Discount discount)) return;
+            int last = Records(typeof(Discount)).Cast<Discount>().SelectMany(d => d.DiscountItems ?? new DiscountItem[0]).Select(l => l.ID).DefaultIfEmpty(0).Max();
+            foreach (var line in discount.DiscountItems ?? new DiscountItem[0])
+            {
+                if (line.ID == 0) line.ID = ++last;
+                line.DiscountID = discount.ID;
+            }
         }
 
         /// <summary>True when text starts with the type's name or its plural (Item, Items, ItemCategories).</summary>

@@ -303,7 +303,9 @@ INSERT INTO pricingrule (id, name, description, isActive, productInclTypeId, pro
     (2, 'Beans bulk price', 'Beans at 29.00/kg from 5 kg', 1, 2, 2,
         1, 30, 0, 29.00, 1, 1, NULL, 1, 5, NULL, 1, NOW() - INTERVAL 30 DAY, NOW() + INTERVAL 60 DAY, 1, 0),
     (3, 'Old coffee promo', 'Expired', 0, 3, 3,
-        1, 10, 0.05, 0, 1, 1, NULL, 0, NULL, NULL, 1, NOW() - INTERVAL 400 DAY, NOW() - INTERVAL 300 DAY, 1, 0);
+        1, 10, 0.05, 0, 1, 1, NULL, 0, NULL, NULL, 1, NOW() - INTERVAL 400 DAY, NOW() - INTERVAL 300 DAY, 1, 0),
+    (4, 'Retail dollar off', '1.00 off everything for the Retail group', 1, 1, NULL,
+        1, 20, 0, 1.00, 1, 3, 2, 0, NULL, NULL, 0, NULL, NULL, 1, 0);
 
 -- A real 16x16 baseline JPEG, Base64.
 INSERT INTO image (id, tableName, recordId, type, imageFull) VALUES

@@ -166,6 +166,10 @@ Public Class RunTests
         Settings.CustomerJSUsers = 0
         Try
             Dim stray = MyWebService.PelleNia.InsertCustomer(New ws.Customer With {.Name = "Walk-in " & Now.Ticks, .Status = 0})
+            Dim retail = CStr(Query(main, "INSERT INTO account (typeId) VALUES (10); " &
+                "INSERT INTO customer (accountId, name, number, statusId) VALUES (LAST_INSERT_ID(), @p0, 'C9', 30); " &
+                "INSERT INTO accountgrouprelation (accountId, groupId) SELECT accountId, 2 FROM customer WHERE id = LAST_INSERT_ID(); " &
+                "SELECT id FROM customer WHERE name = @p0", "Outback Annex " & Now.Ticks).Single()(0))
             RunStep(main, "UploadCustomers")
 
             Dim acme = MyWebService.PelleNia.GetCustomerByRemote_Code("1")
@@ -180,7 +184,7 @@ Public Class RunTests
             Assert.Equal(addresses(acme), addresses(kiosk))
             Assert.Equal({"Kim", "Nguyen"}, {kiosk.First_Name, kiosk.Last_Name})
             Assert.Equal({"6 Billing 88 Wharf Street/"}, addresses(MyWebService.PelleNia.GetCustomerByRemote_Code("2")))
-            Assert.Null(MyWebService.PelleNia.GetCustomerByRemote_Code("3"))
+            Assert.Null(MyWebService.PelleNia.GetCustomerByRemote_Code(retail))
             Assert.Equal(1, MyWebService.PelleNia.GetCustomerByID(stray).Status)
 
             Query(main, "UPDATE customer SET name = 'Harbour Hardware Pty Ltd' WHERE id = 2")
@@ -189,7 +193,7 @@ Public Class RunTests
             Assert.Equal(acme.Modified, MyWebService.PelleNia.GetCustomerByRemote_Code("1").Modified)
             Assert.Equal(kiosk.Modified, MyWebService.PelleNia.GetCustomerByRemote_Code("5").Modified)
             Assert.Equal("Harbour Hardware Pty Ltd", MyWebService.PelleNia.GetCustomerByRemote_Code("2").Name)
-            Assert.True(MyWebService.PelleNia.GetCustomerByRemote_Code("3").Hold_Credit)
+            Assert.True(MyWebService.PelleNia.GetCustomerByRemote_Code(retail).Hold_Credit)
         Finally
             Close(main)
         End Try
@@ -260,6 +264,45 @@ Public Class RunTests
             Settings.InStock = 1
             RunStep(main, "GetProducts")
             Assert.Equal(98D, item("1", warehouse).In_Stock.Value)
+        Finally
+            Close(main)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PricingStepsTurnRulesIntoDiscountsAndAFullRunHonoursSkipItemDiscounts()
+        Dim main = StartProgram()
+        Settings.CustomerAccountGroupIDs = ""
+        Settings.SkipItemDiscounts = False
+        Dim lines = Function(rule As String) MyWebService.PelleNia.GetDiscountByRemote_Code(rule).DiscountItems
+        Try
+            For Each stepName In {"UploadItemCategories", "GetProducts", "UploadItemPrices", "UploadDiscounts"}
+                RunStep(main, stepName)
+            Next
+            Dim price = lines("2").Single()
+            Assert.Equal({CObj(MyWebService.PelleNia.GetItemByRemote_Code("2").ID), ws.Discount_Type.ByPriceChange, 29D, 5D}, {price.ItemID, price.Discount_Type, price.Discount_Value, price.Quantity})
+            Dim cups = lines("1").Single()
+            Assert.Equal({CObj(MyWebService.PelleNia.GetItemCategoryByRemote_Code("2").ID), ws.Discount_Type.ByPercentage, 10D, "Wholesale"}, {cups.ItemCategoryID, cups.Discount_Type, cups.Discount_Value, cups.Customer_Discount_Group})
+            Dim retail = lines("4").Single()
+            Assert.Equal({CObj(0), ws.Discount_Type.ByAmount, 1D, "Retail"}, {retail.ItemCategoryID, retail.Discount_Type, retail.Discount_Value, retail.Customer_Discount_Group})
+            Assert.Null(MyWebService.PelleNia.GetDiscountByRemote_Code("3"))
+
+            RunStep(main, "UploadItemPrices")
+            RunStep(main, "UploadDiscounts")
+            Dim log = main.txtLog.Lines.Where(Function(l) l.Length > 0).ToList()
+            Assert.Equal({"Item prices added or updated: 0", "Discounts added or updated: 0, removed: 0"}, log.Skip(log.Count - 2))
+
+            Query(main, "UPDATE pricingrule SET isActive = 0 WHERE id = 4")
+            Query(main, "UPDATE pricingrule SET paPercent = 0.2 WHERE id = 1")
+            Settings.SkipItemDiscounts = True
+            main.RunFullIntegrationToolStripMenuItem.PerformClick()
+            WaitForRun(main)
+            Assert.Equal({10D, 0D}, {lines("1").Single().Discount_Value, CDec(MyWebService.PelleNia.GetDiscountByRemote_Code("4").Status)})
+
+            Settings.SkipItemDiscounts = False
+            main.RunFullIntegrationToolStripMenuItem.PerformClick()
+            WaitForRun(main)
+            Assert.Equal({20D, 1D}, {lines("1").Single().Discount_Value, CDec(MyWebService.PelleNia.GetDiscountByRemote_Code("4").Status)})
         Finally
             Close(main)
         End Try
