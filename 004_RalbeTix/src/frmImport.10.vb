@@ -76,22 +76,10 @@ Partial Public Class frmImport
         Dim header As Sales.SalesOrderHeaderSingleCurrency = so.Header
 
         ' The Fishbowl customer's own name and default shipping terms.
-        Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-        command.CommandText = "SELECT name, defaultShipTermsId FROM customer WHERE id = @id"
-        Dim idParam As IDbDataParameter = command.CreateParameter()
-        idParam.ParameterName = "@id"
-        idParam.Value = CInt(customer.Remote_Code)
-        command.Parameters.Add(idParam)
-        Dim reader As IDataReader = command.ExecuteReader()
-        Dim shipTermsId As Object = DBNull.Value
-        If reader.Read() Then
-            header.CustomerName = reader("name")
-            shipTermsId = reader("defaultShipTermsId")
-        End If
-        reader.Close()
-        command.Dispose()
-        If header.CustomerName Is Nothing Then Return "customer " & customer.Remote_Code & " is not in Fishbowl."
-        If Not IsDBNull(shipTermsId) Then header.ShippingTerms = GetShipTermsName(shipTermsId)
+        Dim fishbowlCustomer As Dictionary(Of String, Object) = ReadFishbowlRows(MyFishbowl.Connection, "SELECT name, defaultShipTermsId FROM customer WHERE id = @p0", CInt(customer.Remote_Code)).FirstOrDefault()
+        If fishbowlCustomer Is Nothing Then Return "customer " & customer.Remote_Code & " is not in Fishbowl."
+        header.CustomerName = fishbowlCustomer("name")
+        If fishbowlCustomer("defaultShipTermsId") IsNot Nothing Then header.ShippingTerms = GetShipTermsName(fishbowlCustomer("defaultShipTermsId"))
 
         header.Status = My.Settings.FishbowlSalesOrderStatus
         If My.Settings.InvoiceNumbering <> 0 Then header.SONum = My.Settings.PelleNiaPrefix & If(String.IsNullOrEmpty(order.Number), CStr(order.ID), order.Number)
