@@ -515,4 +515,31 @@ Public Class FishbowlAPI
         End Try
         Return ""
     End Function
+
+    ''' <summary>
+    ''' The rows of a query on the open database connection, each by column name in any case,
+    ''' with NULL as Nothing; values are passed as the parameters @p0, @p1, ...
+    ''' </summary>
+    Public Function ReadRows(ByVal sql As String, ByVal ParamArray values() As Object) As List(Of Dictionary(Of String, Object))
+        Dim rows As New List(Of Dictionary(Of String, Object))
+        Using command As IDbCommand = Connection.CreateCommand()
+            command.CommandText = sql
+            For i As Integer = 0 To values.Length - 1
+                Dim parameter As IDbDataParameter = command.CreateParameter()
+                parameter.ParameterName = "@p" & i
+                parameter.Value = values(i)
+                command.Parameters.Add(parameter)
+            Next
+            Using reader As IDataReader = command.ExecuteReader()
+                While reader.Read()
+                    Dim row As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+                    For i As Integer = 0 To reader.FieldCount - 1
+                        row(reader.GetName(i)) = If(reader.IsDBNull(i), Nothing, reader.GetValue(i))
+                    Next
+                    rows.Add(row)
+                End While
+            End Using
+        End Using
+        Return rows
+    End Function
 End Class

@@ -39,25 +39,30 @@ Partial Public Class frmImport
                 BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, msg))
                 MyWebService.PelleNia.InsertLog("DownloadJobs", msg, My.Computer.Name, MyWebService.UserID)
                 MyWebService.Reload()
-                If My.Settings.EmailAddress.Length > 0 Then
-                    Dim email As New ws.Email
-                    email.CompanyID = MyWebService.CompanyID
-                    email.From_JSUserID = MyWebService.UserID
-                    email.Body = msg
-                    email.Name = "PelleNia Integration"
-                    email.Status = 0
-                    email.Subject = "Alert: Could not import a sale into Fishbowl"
-                    email.To_Email_Address = My.Settings.EmailAddress
-                    email.Modified = Now.ToUniversalTime
-                    MyWebService.PelleNia.InsertEmail(email)
-                    MyWebService.Reload()
-                End If
+                If My.Settings.EmailAddress.Length > 0 Then SendAlertEmail("Alert: Could not import a sale into Fishbowl", msg)
             End If
             BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.ProgressBarValue, i + 1))
         Next
 
         BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.AppendLogText, "Sales imported: " & imported))
         MyWebService.PelleNia.InsertLog("DownloadJobs", "Imported: " & imported, My.Computer.Name, MyWebService.UserID)
+        MyWebService.Reload()
+    End Sub
+
+    ''' <summary>
+    ''' An alert from the integration to EmailAddress, sent through the web service.
+    ''' </summary>
+    Private Sub SendAlertEmail(ByVal subject As String, ByVal body As String)
+        Dim email As New ws.Email
+        email.CompanyID = MyWebService.CompanyID
+        email.From_JSUserID = MyWebService.UserID
+        email.Body = body
+        email.Name = "PelleNia Integration"
+        email.Status = 0
+        email.Subject = subject
+        email.To_Email_Address = My.Settings.EmailAddress
+        email.Modified = Now.ToUniversalTime
+        MyWebService.PelleNia.InsertEmail(email)
         MyWebService.Reload()
     End Sub
 
@@ -76,7 +81,7 @@ Partial Public Class frmImport
         Dim header As Sales.SalesOrderHeaderSingleCurrency = so.Header
 
         ' The Fishbowl customer's own name and default shipping terms.
-        Dim fishbowlCustomer As Dictionary(Of String, Object) = ReadFishbowlRows(MyFishbowl.Connection, "SELECT name, defaultShipTermsId FROM customer WHERE id = @p0", CInt(customer.Remote_Code)).FirstOrDefault()
+        Dim fishbowlCustomer As Dictionary(Of String, Object) = MyFishbowl.ReadRows("SELECT name, defaultShipTermsId FROM customer WHERE id = @p0", CInt(customer.Remote_Code)).FirstOrDefault()
         If fishbowlCustomer Is Nothing Then Return "customer " & customer.Remote_Code & " is not in Fishbowl."
         header.CustomerName = fishbowlCustomer("name")
         If fishbowlCustomer("defaultShipTermsId") IsNot Nothing Then header.ShippingTerms = GetShipTermsName(fishbowlCustomer("defaultShipTermsId"))
@@ -170,7 +175,7 @@ Partial Public Class frmImport
 
         BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Reading customers from Fishbowl"))
         ' A customer in several groups is taken once, with its first group.
-        Dim allRows As List(Of Dictionary(Of String, Object)) = ReadFishbowlRows(MyFishbowl.Connection,
+        Dim allRows As List(Of Dictionary(Of String, Object)) = MyFishbowl.ReadRows(
             "SELECT customer.id, customer.accountId, customer.name, customer.number, customer.parentId, customer.statusId, customer.activeFlag, " &
             "customer.taxExempt, customer.defaultPaymentTermsId, customer.note, customer.customFields, sysuser.firstName, sysuser.lastName, " &
             "accountgroup.id AS groupId, accountgroup.name AS groupName FROM customer " &
@@ -210,7 +215,7 @@ Partial Public Class frmImport
 
             ' The default contacts give the person's name, phones and e-mail.
             Dim contactName As String = ""
-            For Each contact As Dictionary(Of String, Object) In ReadFishbowlRows(MyFishbowl.Connection, "SELECT contactName, datus, typeId FROM contact WHERE accountId = @p0 AND defaultFlag = 1 ORDER BY id", row("accountId"))
+            For Each contact As Dictionary(Of String, Object) In MyFishbowl.ReadRows("SELECT contactName, datus, typeId FROM contact WHERE accountId = @p0 AND defaultFlag = 1 ORDER BY id", row("accountId"))
                 If contactName.Length = 0 Then contactName = If(contact("contactName"), "")
                 Select Case CInt(contact("typeId"))
                     Case 10 : customer.Home_Phone = contact("datus")
@@ -308,7 +313,7 @@ Partial Public Class frmImport
         Dim existing As New List(Of ws.PaymentTerms)(MyWebService.PelleNia.GetPaymentTerms())
         MyWebService.Reload()
         Dim ids As New Dictionary(Of String, Integer)
-        For Each row As Dictionary(Of String, Object) In ReadFishbowlRows(MyFishbowl.Connection, "SELECT id, name, netDays, nextMonth, activeFlag FROM paymentterms")
+        For Each row As Dictionary(Of String, Object) In MyFishbowl.ReadRows("SELECT id, name, netDays, nextMonth, activeFlag FROM paymentterms")
             Dim terms As New ws.PaymentTerms With {.Remote_Code = CStr(row("id")), .Name = row("name"), .Days = row("netDays"),
                 .End_Of_Month = CBool(row("nextMonth")), .Status = If(CBool(row("activeFlag")), ws.Status.Active, ws.Status.Inactive)}
             Dim current As ws.PaymentTerms = existing.LastOrDefault(Function(t) t.Remote_Code = terms.Remote_Code)
@@ -327,7 +332,7 @@ Partial Public Class frmImport
     ''' those that RemoveDuplicateAddresses finds repeated.
     ''' </summary>
     Private Function GetFishbowlAddresses(ByVal accountId As Object) As List(Of Dictionary(Of String, Object))
-        Dim rows As List(Of Dictionary(Of String, Object)) = ReadFishbowlRows(MyFishbowl.Connection,
+        Dim rows As List(Of Dictionary(Of String, Object)) = MyFishbowl.ReadRows(
             "SELECT address.id, address.name, address.address, address.city, address.zip, stateconst.code AS stateCode, countryconst.name AS countryName, address.typeID " &
             "FROM address LEFT JOIN stateconst ON stateconst.id = address.stateId LEFT JOIN countryconst ON countryconst.id = address.countryId " &
             "WHERE address.accountId = @p0 AND address.defaultFlag = 1 AND address.activeFlag = 1 AND address.typeID IN (10, 20, 50) ORDER BY address.typeID DESC", accountId)
@@ -360,33 +365,6 @@ Partial Public Class frmImport
     End Sub
 
     ''' <summary>
-    ''' The rows of a query on a Fishbowl database connection, each by column name in any case,
-    ''' with NULL as Nothing; values are passed as the parameters @p0, @p1, ...
-    ''' </summary>
-    Private Function ReadFishbowlRows(ByVal connection As IDbConnection, ByVal sql As String, ByVal ParamArray values() As Object) As List(Of Dictionary(Of String, Object))
-        Dim rows As New List(Of Dictionary(Of String, Object))
-        Using command As IDbCommand = connection.CreateCommand()
-            command.CommandText = sql
-            For i As Integer = 0 To values.Length - 1
-                Dim parameter As IDbDataParameter = command.CreateParameter()
-                parameter.ParameterName = "@p" & i
-                parameter.Value = values(i)
-                command.Parameters.Add(parameter)
-            Next
-            Using reader As IDataReader = command.ExecuteReader()
-                While reader.Read()
-                    Dim row As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-                    For i As Integer = 0 To reader.FieldCount - 1
-                        row(reader.GetName(i)) = If(reader.IsDBNull(i), Nothing, reader.GetValue(i))
-                    Next
-                    rows.Add(row)
-                End While
-            End Using
-        End Using
-        Return rows
-    End Function
-
-    ''' <summary>
     ''' Fishbowl's product tree becomes PelleNia item categories keyed by Remote_Code = the tree node
     ''' id, parents before children (ParentID is the parent's PelleNia ID, 0 at the top); categories
     ''' whose node is gone are set to status 1.
@@ -395,7 +373,7 @@ Partial Public Class frmImport
         BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading item categories"))
         Dim categories As New List(Of ws.ItemCategory)(MyWebService.PelleNia.GetItemCategories())
         MyWebService.Reload()
-        Dim pending As List(Of Dictionary(Of String, Object)) = ReadFishbowlRows(MyFishbowl.Connection, "SELECT id, name, description, parentId FROM producttree ORDER BY id")
+        Dim pending As List(Of Dictionary(Of String, Object)) = MyFishbowl.ReadRows("SELECT id, name, description, parentId FROM producttree ORDER BY id")
         Dim ids As New Dictionary(Of String, Integer)
         Dim added, updated, removed As Integer
         ' Each pass takes the nodes at the top or whose parent is done; a node whose parent never
@@ -443,6 +421,17 @@ Partial Public Class frmImport
     End Sub
 
     ''' <summary>
+    ''' The PelleNia IDs of the active item categories that came from Fishbowl, by Remote_Code (the
+    ''' tree node id).
+    ''' </summary>
+    Private Function GetPelleNiaCategoryIDs() As Dictionary(Of String, Integer)
+        Dim ids As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemCategories().
+            Where(Function(c) c.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(c.Remote_Code)).ToDictionary(Function(c) c.Remote_Code, Function(c) c.ID)
+        MyWebService.Reload()
+        Return ids
+    End Function
+
+    ''' <summary>
     ''' Fishbowl products become PelleNia items, one per product and PelleNia location, read a page
     ''' at a time by GetFishbowlProductsAsync; then the new items are inserted, the changed ones
     ''' updated with their stock change recorded, the items of inactive products and of removed
@@ -460,9 +449,7 @@ Partial Public Class frmImport
         Dim PelleNiaLocations As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemLocations().
             Where(Function(l) l.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(l.Remote_Code)).ToDictionary(Function(l) l.Remote_Code, Function(l) l.ID)
         MyWebService.Reload()
-        Dim PelleNiaCategories As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemCategories().
-            Where(Function(c) c.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(c.Remote_Code)).ToDictionary(Function(c) c.Remote_Code, Function(c) c.ID)
-        MyWebService.Reload()
+        Dim PelleNiaCategories As Dictionary(Of String, Integer) = GetPelleNiaCategoryIDs()
         Dim CustomFields As List(Of ws.CustomFields) = MyWebService.PelleNia.GetCustomFieldsForSync(Nothing, New Date(2000, 1, 1)).Where(Function(f) f.Table_Name = "Item").ToList()
         MyWebService.Reload()
 
@@ -477,12 +464,12 @@ Partial Public Class frmImport
         fishbowl.LoadAllCredentialsFromSettings()
         fishbowl.OpenConnection()
         Try
-            For Each rate As Dictionary(Of String, Object) In ReadFishbowlRows(fishbowl.Connection, "SELECT id, rate FROM taxrate")
+            For Each rate As Dictionary(Of String, Object) In fishbowl.ReadRows("SELECT id, rate FROM taxrate")
                 Dim code As ws.TaxCode = GetTaxCodeByRemoteCode(taxCodes, CStr(rate("id")))
                 If code Is Nothing Then code = If(CDbl(rate("rate")) = 0, GetNoneTaxCode(taxCodes), defaultTaxCode)
                 pelleNiaAndFbTaxCodeDict(CInt(rate("id"))) = code.ID
             Next
-            productCount = CInt(ReadFishbowlRows(fishbowl.Connection, "SELECT COUNT(*) AS products FROM product WHERE kitFlag = 0")(0)("products"))
+            productCount = CInt(fishbowl.ReadRows("SELECT COUNT(*) AS products FROM product WHERE kitFlag = 0")(0)("products"))
         Finally
             fishbowl.CloseConnection()
         End Try
@@ -648,8 +635,11 @@ Partial Public Class frmImport
     ''' cost is the first of the average, default vendor, last and standard costs that is set.
     ''' </summary>
     Private Sub CheckFishbowlProductsAgainstPelleNia(ByVal PelleNiaUploadList As List(Of PelleNiaProductUpload), ByVal ProductIds As List(Of Integer), ByVal ProductInformation As Dictionary(Of Integer, FishbowlProductInfo), ByVal AverageCostOfProducts As Dictionary(Of Integer, Double), ByVal DefaultVendorCosts As Dictionary(Of Integer, Double), ByVal LastCosts As Dictionary(Of Integer, Double), ByVal StandardCosts As Dictionary(Of Integer, Double), ByVal FishbowlInventoryInLocations As Dictionary(Of String, FishbowlProductInLocation), ByVal PelleNiaProducts As Dictionary(Of String, ws.Item), ByVal PelleNiaLocations As Dictionary(Of String, Integer), ByVal PelleNiaCategories As Dictionary(Of String, Integer), ByVal pelleNiaAndFbTaxCodeDict As Dictionary(Of Integer, Integer), ByVal CustomFields As List(Of ws.CustomFields), ByVal UncategorisedID As Integer)
-        Dim taxPercentages As Dictionary(Of Integer, Double) = MyWebService.PelleNia.GetTaxCodes().ToDictionary(Function(t) t.ID, Function(t) t.Percentage)
-        MyWebService.Reload()
+        Dim taxPercentages As New Dictionary(Of Integer, Double)
+        If My.Settings.UseTaxInclusivePricing Then
+            taxPercentages = MyWebService.PelleNia.GetTaxCodes().ToDictionary(Function(t) t.ID, Function(t) t.Percentage)
+            MyWebService.Reload()
+        End If
         Dim mapping As Specialized.StringCollection = If(My.Settings.CustomFieldMapping, New Specialized.StringCollection)
 
         For Each productId As Integer In ProductIds
@@ -663,8 +653,9 @@ Partial Public Class frmImport
                 price = Math.Round(price * CDec(1 + taxPercentages(taxCodeID) / 100), 4)
             End If
 
+            Dim partId As Integer = If(My.Settings.SkipItemsNotInLocations, GetPartID(productId), 0)
             For Each location As KeyValuePair(Of String, Integer) In PelleNiaLocations
-                If My.Settings.SkipItemsNotInLocations AndAlso Not IsPartInLocationGroup(GetPartID(productId), location.Key) Then Continue For
+                If My.Settings.SkipItemsNotInLocations AndAlso Not IsPartInLocationGroup(partId, location.Key) Then Continue For
                 Dim key As String = productId & "," & location.Value
                 Dim stock As FishbowlProductInLocation = Nothing
                 FishbowlInventoryInLocations.TryGetValue(key, stock)
@@ -743,9 +734,7 @@ Partial Public Class frmImport
     Private Sub UploadDiscounts()
         BackgroundWorker1.ReportProgress(0, New ProgressUpdate(ProgressType.StatusLabel, "Uploading discounts"))
         Dim rules As List(Of Dictionary(Of String, Object)) = ReadPricingRules()
-        Dim categories As Dictionary(Of String, Integer) = MyWebService.PelleNia.GetItemCategories().
-            Where(Function(c) c.Status = ws.Status.Active AndAlso Not String.IsNullOrEmpty(c.Remote_Code)).ToDictionary(Function(c) c.Remote_Code, Function(c) c.ID)
-        MyWebService.Reload()
+        Dim categories As Dictionary(Of String, Integer) = GetPelleNiaCategoryIDs()
 
         Dim saved, removed As Integer
         For Each rule As Dictionary(Of String, Object) In rules.Where(Function(r) {1, 3}.Contains(CInt(r("productInclTypeId"))) AndAlso {10, 20}.Contains(CInt(r("paTypeId"))))
@@ -801,7 +790,7 @@ Partial Public Class frmImport
         fishbowl.OpenConnection()
         Dim rules As List(Of Dictionary(Of String, Object))
         Try
-            rules = ReadFishbowlRows(fishbowl.Connection,
+            rules = fishbowl.ReadRows(
                 "SELECT pricingrule.*, accountgroup.name AS groupName FROM pricingrule " &
                 "LEFT JOIN accountgroup ON accountgroup.id = pricingrule.customerInclId AND pricingrule.customerInclTypeId = 3 " &
                 "WHERE pricingrule.isActive = 1 AND pricingrule.paApplies = 1 AND (pricingrule.dateApplies = 0 OR CURRENT_TIMESTAMP BETWEEN pricingrule.dateBegin AND pricingrule.dateEnd)")

@@ -36,17 +36,7 @@ Partial Public Class frmImport
                 ' The alert email goes out only for the login-limit error, only when the schedule
                 ' is enabled, and only when an address is set.
                 If errorMsg.Contains("The login limit has been reached for the server's key") AndAlso My.Settings.ScheduleEnabled AndAlso My.Settings.EmailAddress.Length > 0 Then
-                    Dim customer As New ws.Email
-                    customer.CompanyID = MyWebService.CompanyID
-                    customer.From_JSUserID = MyWebService.UserID
-                    customer.Body = "Hello, unfortunately the automated Fishbowl integration with PelleNia failed to start as the Fishbowl connection could not be opened." & vbCrLf & vbCrLf & errorMsg
-                    customer.Name = "PelleNia Integration"
-                    customer.Status = 0
-                    customer.Subject = "Alert: Could not open Fishbowl API connection"
-                    customer.To_Email_Address = My.Settings.EmailAddress
-                    customer.Modified = Now.ToUniversalTime
-                    MyWebService.PelleNia.InsertEmail(customer)
-                    MyWebService.Reload()
+                    SendAlertEmail("Alert: Could not open Fishbowl API connection", "Hello, unfortunately the automated Fishbowl integration with PelleNia failed to start as the Fishbowl connection could not be opened." & vbCrLf & vbCrLf & errorMsg)
                 End If
                 Exit Sub
             End If

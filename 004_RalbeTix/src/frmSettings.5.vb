@@ -45,14 +45,9 @@ Partial Public Class frmSettings
         fishbowl.LoadAllCredentialsFromSettings()
         If Not fishbowl.OpenConnection() Then Return False
         Try
-            Using cmd As IDbCommand = fishbowl.Connection.CreateCommand()
-                cmd.CommandText = query
-                Using reader As IDataReader = cmd.ExecuteReader()
-                    While reader.Read()
-                        add(CStr(reader("id")), CStr(reader("name")))
-                    End While
-                End Using
-            End Using
+            For Each row As Dictionary(Of String, Object) In fishbowl.ReadRows(query)
+                add(CStr(row("id")), CStr(row("name")))
+            Next
             Return True
         Catch ex As Exception
             Return False
