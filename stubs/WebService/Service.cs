@@ -221,9 +221,10 @@ namespace WebService
             return null;
         }
 
-        /// <summary>Gives a discount's new lines their own IDs, as the service's database would.</summary>
+        /// <summary>Gives a discount's new lines their own IDs, as the service's database would, and an item its location's name.</summary>
         void NumberLines(object record)
         {
+            if (record is Item item) item.ItemLocationName = Records(typeof(ItemLocation)).Cast<ItemLocation>().FirstOrDefault(l => l.ID == item.ItemLocationID)?.Name;
             if (!(record is Discount discount)) return;
             int last = Records(typeof(Discount)).Cast<Discount>().SelectMany(d => d.DiscountItems ?? new DiscountItem[0]).Select(l => l.ID).DefaultIfEmpty(0).Max();
             foreach (var line in discount.DiscountItems ?? new DiscountItem[0])
