@@ -98,7 +98,9 @@ Public Class SettingsDialogTests
         Using dialog = OpenDialog(Function(d) d.TabPage1)
             Assert.True(dialog.rbFDB.Checked)
             Assert.Equal({"Main Warehouse", "Showroom"}, dialog.lbLocations.Items.Cast(Of ClListItem)().Select(Function(i) i.Text).ToArray())
+            ' Both stay checked: an unchecked location is disabled on the service for the tests after this one.
             dialog.lbLocations.SetItemChecked(0, True)
+            dialog.lbLocations.SetItemChecked(1, True)
 
             Dim saves As Boolean
             Assert.Empty(ClosingDialogs(Sub() saves = dialog.ValidateAndSave()))
