@@ -60,7 +60,7 @@ namespace CALDERIX.Fishbowl.Client.Clients
         {
             // Stored so the retry loop can log in again with the same credentials.
             Username = User;
-            this.Password = Password;
+            this.Password = password_pre_hashed ? Password : FishbowlPasswordUtil.Hash(Password);
 
             LoginRq lr = new LoginRq()
             {
