@@ -19,9 +19,8 @@ namespace CALDERIX.Fishbowl.Import.Sales
 
         public string ToCSV()
         {
-            // Header columns are the distinct keys across all rows, but each data row writes only
-            // its own keys, so rows with different key sets or key orders fall out of line with
-            // the header.
+            // Header columns are the distinct keys across all rows, and each data row writes its
+            // values in that same key order so they line up with the header.
             List<String> SODetailCustomFieldHeaders = this.SODetails.SelectMany(k => k.CustomFields.Keys).Distinct().ToList();
             List<String> SODetailItemCustomFieldHeaders = this.SODetails.SelectMany(k => k.ItemCustomFields.Keys).Distinct().ToList();
 
@@ -57,8 +56,8 @@ namespace CALDERIX.Fishbowl.Import.Sales
                         // buffered record would land after the custom field values.
                         csv.WriteRecord(row);
                         csv.Flush();
-                        strOut.Write(CSVTools.AppendCustomFieldValues(row.CustomFields.Keys.ToList(), row.CustomFields));
-                        strOut.Write(CSVTools.AppendCustomFieldValues(row.ItemCustomFields.Keys.ToList(), row.ItemCustomFields));
+                        strOut.Write(CSVTools.AppendCustomFieldValues(SODetailCustomFieldHeaders, row.CustomFields));
+                        strOut.Write(CSVTools.AppendCustomFieldValues(SODetailItemCustomFieldHeaders, row.ItemCustomFields));
                         strOut.WriteLine();
                     }
                     strOut.Flush();
