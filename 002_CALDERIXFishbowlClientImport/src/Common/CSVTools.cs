@@ -1,7 +1,6 @@
 using System.Collections.Generic;
 using System.Linq;
 using System.Text;
-using System.Text.RegularExpressions;
 using CALDERIX.Fishbowl.Client.Models.JSON.Common;
 
 namespace CALDERIX.Fishbowl.Client.Import.Common
@@ -77,7 +76,7 @@ namespace CALDERIX.Fishbowl.Client.Import.Common
 
         /// <summary>
         /// Splits on CRLF only if the text holds both \r and \n anywhere. Otherwise it splits on
-        /// \n. Whitespace-only lines are dropped.
+        /// \n, in both cases outside quoted fields. Whitespace-only lines are dropped.
         /// </summary>
         public static Rows ToRows(this string csv_string)
         {
@@ -85,11 +84,11 @@ namespace CALDERIX.Fishbowl.Client.Import.Common
             string[] list;
             if (csv_string.Contains('\r') && csv_string.Contains('\n'))
             {
-                list = Regex.Split(csv_string, "\r\n");
+                list = SplitOutsideQuotes(csv_string, "\r\n");
             }
             else
             {
-                list = Regex.Split(csv_string, "\n");
+                list = SplitOutsideQuotes(csv_string, "\n");
             }
 
             foreach (var item in list)
@@ -102,6 +101,28 @@ namespace CALDERIX.Fishbowl.Client.Import.Common
 
             return rows;
 
+        }
+
+        private static string[] SplitOutsideQuotes(string text, string separator)
+        {
+            var parts = new List<string>();
+            var inQuotes = false;
+            var start = 0;
+            for (var i = 0; i < text.Length; i++)
+            {
+                if (text[i] == '"')
+                {
+                    inQuotes = !inQuotes;
+                }
+                else if (!inQuotes && string.CompareOrdinal(text, i, separator, 0, separator.Length) == 0)
+                {
+                    parts.Add(text.Substring(start, i - start));
+                    start = i + separator.Length;
+                    i = start - 1;
+                }
+            }
+            parts.Add(text.Substring(start));
+            return parts.ToArray();
         }
     }
 }
