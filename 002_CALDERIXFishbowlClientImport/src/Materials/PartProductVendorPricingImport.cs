@@ -23,7 +23,7 @@ namespace CALDERIX.Fishbowl.Client.Import.Materials
         /// first-seen order. The header and each row call this separately, so Rows must not change
         /// while ToCSV runs.
         /// </summary>
-        public List<string> ToTrack { get { return Rows.SelectMany(k => k.Tracks).Select(k => k).Distinct().ToList(); } }
+        public List<string> ToTrack { get { return Rows.SelectMany(k => k.Tracks ?? Enumerable.Empty<string>()).Select(k => k).Distinct().ToList(); } }
 
         public List<string> Part_CustomField_Names { get { return Rows.SelectMany(k => k.Part_CustomFields).Select(k => k.Key).Distinct().ToList(); } }
 
@@ -74,7 +74,7 @@ namespace CALDERIX.Fishbowl.Client.Import.Materials
                     writer.Flush();
                     stringBuilder.Append(writer.ToString());
                 }
-                stringBuilder.Append(CSVTools.AppendTracking(ToTrack, sing.Tracks));
+                stringBuilder.Append(CSVTools.AppendTracking(ToTrack, sing.Tracks ?? new List<string>()));
                 stringBuilder.Append(CSVTools.AppendCustomFieldValues(Part_CustomField_Names, sing.Part_CustomFields));
                 stringBuilder.Append(CSVTools.AppendCustomFieldValues(Product_CustomField_Names, sing.Product_CustomFields));
                 stringBuilder.AppendLine();
