@@ -109,7 +109,6 @@ namespace CALDERIX.Fishbowl.Client.Import.Materials
                         // Flush pushes the CsvWriter's buffered record into sw before it is copied
                         // out.
                         csvWriter.Flush();
-                        sw.WriteLine();
                         sw.Flush();
 
                         csv.Append(sw.ToString());
