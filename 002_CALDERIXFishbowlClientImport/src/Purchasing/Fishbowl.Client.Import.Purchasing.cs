@@ -83,10 +83,9 @@ namespace CALDERIX.Fishbowl.Client.Import.Purchasing
                         // Flushing before writing straight to the StringWriter keeps each record
                         // ahead of its custom values.
                         csvWriter.Flush();
-                        // Each item's custom values follow its own key order rather than
-                        // itemCFkeys, so items with differing keys can misalign under the CFI-
-                        // header.
-                        sw.Write(it.CustomFields.Keys.ToList().AppendCustomFieldValues(it.CustomFields));
+                        // Each item's custom values follow itemCFkeys, so they line up under the
+                        // CFI- header.
+                        sw.Write(itemCFkeys.AppendCustomFieldValues(it.CustomFields));
                         sw.WriteLine();
                         sw.Flush();
                     }
