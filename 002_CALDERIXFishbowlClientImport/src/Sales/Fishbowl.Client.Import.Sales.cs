@@ -214,10 +214,9 @@ namespace CALDERIX.Fishbowl.Client.Import.Sales
                         // The writer is flushed before the custom values are written straight to
                         // the StringWriter; without it the record could land after them.
                         csvWriter.Flush();
-                        // Unlike the order header row, item values are laid out by each line's own
-                        // keys rather than cfKeys, so a line whose keys differ from the union, in
-                        // set or order, puts its custom values under the wrong CFI- columns.
-                        sw.Write(it.CustomFields.Keys.ToList().AppendCustomFieldValues(it.CustomFields));
+                        // Item values are laid out by the shared cfKeys, so each line's custom
+                        // values sit under the matching CFI- columns even when its keys differ.
+                        sw.Write(cfKeys.AppendCustomFieldValues(it.CustomFields));
                         sw.WriteLine();
                     } 
                     sw.Flush();
