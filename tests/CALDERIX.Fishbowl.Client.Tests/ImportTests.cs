@@ -103,6 +103,24 @@ namespace CALDERIX.Fishbowl.Client.Tests
             var values = new Dictionary<string, object> { ["A"] = "say \"hi\"", ["C"] = null };
             Assert.Equal(",\"say \"\"hi\"\"\",,\"\"", keys.AppendCustomFieldValues(values));
             Assert.Equal(",\"true\",\"false\",\"true\"", CSVTools.AppendTracking(keys, new List<string> { "C", "A" }));
+
+            // Rows with different custom field keys still line up under the shared header.
+            var so = new SalesOrderSingleCurrency();
+            so.Detail.Add(new SalesOrderItem { CustomerPartNumber = "C-1", CustomFields = { ["Lot"] = "L1" } });
+            so.Detail.Add(new SalesOrderItem { CustomerPartNumber = "C-2", CustomFields = { ["Colour"] = "Red" } });
+            Assert.EndsWith(",CFI-Lot,CFI-Colour", so.ToImport().Rows.Row[1]);
+            Assert.EndsWith("C-2,,\"Red\"", so.ToImport().Rows.Row[4]);
+            var po = new PurchaseOrderImport();
+            po.POItems.Add(new POItem { QuickBooksClassName = "Q-1", CustomFields = { ["Lot"] = "L1" } });
+            po.POItems.Add(new POItem { QuickBooksClassName = "Q-2", CustomFields = { ["Colour"] = "Red" } });
+            Assert.EndsWith("Q-2,,\"Red\"", po.ToImport().Rows.Row[4]);
+
+            // A row whose Tracks was never set counts as tracking nothing.
+            var pricing = new PartProductVendorPricingImport();
+            pricing.Rows.Add(new PartProductVendorPricing { PartNumber = "P-1", Tracks = new List<string> { "Lot" } });
+            pricing.Rows.Add(new PartProductVendorPricing { PartNumber = "P-2" });
+            Assert.EndsWith(",Tracks-Lot", pricing.ToImport().Rows.Row[0]);
+            Assert.EndsWith("\"\",\"false\"", pricing.ToImport().Rows.Row[2].TrimEnd());
         }
 
         [Fact]
@@ -110,6 +128,8 @@ namespace CALDERIX.Fishbowl.Client.Tests
         {
             Assert.Equal(new[] { "a,\"x\ny\"", "b" }, "a,\"x\ny\"\r\n\r\nb\r\n".ToRows().Row);
             Assert.Equal(new[] { "a", "b" }, "a\n \nb\n".ToRows().Row);
+            Assert.Equal(new[] { "a,\"x\r\ny\"", "b" }, "a,\"x\r\ny\"\r\nb\r\n".ToRows().Row);
+            Assert.Equal(new[] { "a,\"x\ny\"", "b" }, "a,\"x\ny\"\nb\n".ToRows().Row);
         }
     }
 }

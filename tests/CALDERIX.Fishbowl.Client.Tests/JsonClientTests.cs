@@ -93,6 +93,15 @@ namespace CALDERIX.Fishbowl.Client.Tests
                 Assert.Equal(new[] { "ImportRq", "LoginRq", "ImportRq" }, sent.Select(s => s.name));
                 Assert.Equal("hash", (string)sent[1].body["UserPassword"]);
                 Assert.Equal(1, imports);
+
+                // After a login with a plain password, the new login sends that password's hash.
+                var plain = new FishbowlJSONClient("127.0.0.1", server.Port, 1, "App", "Desc");
+                plain.Login("admin", "secret", false);
+                plain.SetTicket("stale");
+                plain.SendRequest<ImportRs>(new ImportRq { Type = "ImportCustomers", Rows = new Rows() });
+                sent = server.Received.Select(Parse).ToList();
+                Assert.Equal(new[] { "LoginRq", "ImportRq", "LoginRq", "ImportRq" }, sent.Skip(3).Select(s => s.name));
+                Assert.Equal((string)sent[3].body["UserPassword"], (string)sent[5].body["UserPassword"]);
             }
         }
 

@@ -55,8 +55,8 @@ Public Class RunTests
         Return rows
     End Function
 
-    Private Shared Function NewSale(customerID As Integer, code As String, quantity As Double, price As Decimal) As ws.Order
-        Return MyWebService.PelleNia.InsertOrder(New ws.Order With {.CustomerID = customerID, .JobStatusID = 1, .Date_Created = Now, .Comments = "Ring first",
+    Private Shared Function NewSale(customerID As Integer, code As String, quantity As Double, price As Decimal, Optional comments As String = "Ring first") As ws.Order
+        Return MyWebService.PelleNia.InsertOrder(New ws.Order With {.CustomerID = customerID, .JobStatusID = 1, .Date_Created = Now, .Comments = comments,
             .OrderItems = {New ws.OrderItem With {.ItemID = 1, .Item_Code = code, .Name = code, .Quantity = quantity, .Price = price, .Item_Unit_Of_Sale = "ea"}}})
     End Function
 
@@ -74,6 +74,7 @@ Public Class RunTests
             Dim sale = NewSale(newCustomer, "CUP90", 3, 4.95D)
             Dim failing = NewSale(known.ID, "NOSUCH", 1, 1D)
             Dim later = NewSale(known.ID, "TAMP58", 2, 25D)
+            Dim twoLines = NewSale(known.ID, "TAMP58", 1, 25D, "Ring first" & vbLf & "Side door")
 
             main.DownloadOrdersOnlyToolStripMenuItem.PerformClick()
             WaitForRun(main)
@@ -86,6 +87,7 @@ Public Class RunTests
                 Dim so = Query(main, "SELECT num, statusId, customerId, note FROM so WHERE id = @p0 AND vendorPO = @p1", order.Remote_Code, CStr(order.ID)).Single()
                 Assert.Equal({"PN" & order.ID, order.Custom_Text_1, 20, If(imported Is sale, customerCode, "1"), "Ring first"}, {so(0), so(0), so(1), CStr(so(2)), so(3)})
             Next
+            Assert.Equal({CObj("Ring first" & vbLf & "Side door")}, Query(main, "SELECT note FROM so WHERE vendorPO = @p0", CStr(twoLines.ID)).Single())
             Dim items = Query(main, "SELECT productNum, qtyOrdered, unitPrice FROM soitem JOIN so ON so.id = soitem.soId WHERE so.vendorPO = @p0", CStr(sale.ID))
             Assert.Equal({"CUP90", 3D, 4.95D}, items.Single().Select(Function(v) CObj(If(TypeOf v Is String, v, CDec(v)))).ToArray())
 
