@@ -21,7 +21,7 @@
 --                             object of customfield.name -> value (text), e.g. {"Region": "Sydney"}
 --                             (the form the API stand-in writes from a CSV import).
 --  * Things the VB code reads straight into String/Double without a DBNull check, so a writer
---    must not leave them NULL for kitFlag = 0 products (frmImport.9.vb:64-80): product.alertNote,
+--    must not leave them NULL for kitFlag = 0 products (frmImport.ProductsAsync.vb:64-80): product.alertNote,
 --    len, width, height, weight, upc, customFields, and sizeUomId / weightUomId / uomId must point
 --    at an existing uom row. Defaults below cover the non-id ones.
 --
@@ -41,7 +41,7 @@ CREATE TABLE countryconst (
     PRIMARY KEY (id),
     UNIQUE KEY u_countryconst_name (name)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_unicode_ci
-  COMMENT='Countries. The program treats id 2 as the United States (frmImport.3.vb:177-186).';
+  COMMENT='Countries. The program treats id 2 as the United States (frmImport.ItemHelpers.vb:177-186).';
 
 CREATE TABLE stateconst (
     id            INT NOT NULL AUTO_INCREMENT,
@@ -152,7 +152,7 @@ CREATE TABLE carrier (
     PRIMARY KEY (id),
     UNIQUE KEY u_carrier_name (name)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_unicode_ci
-  COMMENT='ExportNewCustomer needs an active carrier named Delivery or FB-Delivery (frmImport.7.vb:103).';
+  COMMENT='ExportNewCustomer needs an active carrier named Delivery or FB-Delivery (frmImport.NewCustomer.vb:103).';
 
 CREATE TABLE taxratetype (
     id            INT NOT NULL,
@@ -370,7 +370,7 @@ CREATE TABLE vendorparts (
     qtyMin        DECIMAL(28,9) NULL,
     defaultFlag   TINYINT(1) NOT NULL DEFAULT 0,
     -- At most one default vendor per part: the cost queries join "defaultFlag = 1" and a second
-    -- default row duplicates the product row (frmImport.9.vb:194-197).
+    -- default row duplicates the product row (frmImport.ProductsAsync.vb:194-197).
     defaultPartId INT AS (IF(defaultFlag = 1, partId, NULL)) PERSISTENT,
     PRIMARY KEY (id),
     UNIQUE KEY u_vendorparts_default (defaultPartId),
@@ -395,7 +395,7 @@ CREATE TABLE producttotree (
     UNIQUE KEY u_producttotree (productId, productTreeId),
     KEY k_producttotree_tree (productTreeId)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_unicode_ci
-  COMMENT='The first link by id is a product''s category (frmImport.9.vb:49).';
+  COMMENT='The first link by id is a product''s category (frmImport.ProductsAsync.vb:49).';
 
 CREATE TABLE image (
     id            INT NOT NULL AUTO_INCREMENT,
@@ -507,9 +507,9 @@ CREATE TABLE pricingrule (
 -- Custom fields (both generations the code knows)
 --   customfield.tableId: the entity table (97022306 Product, 2142022944 Customer, 1012013120 SO;
 --   tablereference has rows for these).
---   customfieldtype has NO tableId column: frmImport.7.vb:288 filters the join of customfield
+--   customfieldtype has NO tableId column: frmImport.NewCustomer.vb:288 filters the join of customfield
 --   and customfieldtype on an unqualified "tableid", which is ambiguous when both tables have
---   one. The older lookup (frmImport.3.vb:109, .5.vb:41: SELECT TABLEID FROM CustomFieldType)
+--   one. The older lookup (frmImport.ItemHelpers.vb:109, frmImport.ProductQueries.vb:41: SELECT TABLEID FROM CustomFieldType)
 --   belongs to the older schema and fails here.
 --   The value tables named in tablereference hold legacy per-record values (CustomFieldID,
 --   RecordID, INFO); newer data sits in product/customer/so.customFields JSON.
