@@ -7,6 +7,6 @@ cd "$(dirname "$0")/.."
 dotnet build RalbeTix.sln -nologo -v q
 stubs/start.sh
 
-bin=004_RalbeTix/src/bin/Debug/net48
+bin=RalbeTix/bin/Debug/net48
 sed -i "s|<value>[^<]*integration.asmx</value>|<value>http://127.0.0.1:${WS_PORT:-8077}/integration.asmx</value>|" "$bin/RalbeTix.exe.config"
 MONO_IOMAP=all exec mono "$bin/RalbeTix.exe"

@@ -1,6 +1,6 @@
 -- Stand-in for the Fishbowl inventory server's MySQL database, made up for this project.
 -- This is NOT Fishbowl's own schema: it holds just the tables and columns that the SQL in
--- 004_RalbeTix/src reads, plus the columns a Fishbowl
+-- RalbeTix reads, plus the columns a Fishbowl
 -- API stand-in writes when it applies CSV imports and that later sync steps read.
 --
 -- Conventions

@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Stand-in for the Fishbowl inventory server's MySQL database, made up for this project.
 # It is not Fishbowl's schema or software: just enough tables, columns and rows for the
-# SQL that 004_RalbeTix sends (and for the Fishbowl API stand-in) to run on MariaDB.
+# SQL that RalbeTix sends (and for the Fishbowl API stand-in) to run on MariaDB.
 #
 # Starts a PRIVATE MariaDB instance (never the system service), then loads a fresh copy of
 # the database from schema.sql and seed.sql on every run.

@@ -1,6 +1,6 @@
 -- Stand-in for the Fishbowl inventory server's Firebird database, made up for this project.
 -- This is NOT Fishbowl's own schema: it holds just the tables and columns that the SQL in
--- 004_RalbeTix/src reads through FishbowlAPI.Connection on a Firebird connection, ported from
+-- RalbeTix reads through FishbowlAPI.Connection on a Firebird connection, ported from
 -- the MariaDB stand-in (stubs/fishbowl-db/schema.sql). Tables that none of that SQL reads are
 -- left out, and so are many columns it does not read (dates, details, JSON custom fields),
 -- except on so and customer, which keep all their MariaDB columns.

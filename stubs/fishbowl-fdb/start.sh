@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Stand-in for the Fishbowl inventory server's Firebird database, made up for this project.
-# It is not Fishbowl's schema or software: just the tables and rows the SQL of 004_RalbeTix
+# It is not Fishbowl's schema or software: just the tables and rows the SQL of RalbeTix
 # reads on a Firebird connection.
 #
 # Starts a PRIVATE Firebird 3 SuperServer (never the system service) on 127.0.0.1 with its own
