@@ -56,9 +56,9 @@ Partial Public Class frmImport
         API.LoadAllCredentialsFromSettings()
         API.OpenConnection()
         Dim cmd As IDbCommand = API.Connection.CreateCommand
-        ' Type 0 gets Firebird's FIRST 1 syntax and any other value gets MySQL's LIMIT 1. Both
+        ' Firebird gets its FIRST 1 syntax and any other type gets MySQL's LIMIT 1. Both
         ' return the vendor cost with the newest LASTDATE.
-        If MyFishbowl.FishbowlConnectionType = 0 Then
+        If MyFishbowl.FishbowlConnectionType = FishbowlAPI.FishbowlConnection.Firebird Then
             cmd.CommandText = "SELECT FIRST 1 LASTCOST FROM VENDORPARTS WHERE PartId = " & PartID & " ORDER BY LASTDATE DESC"
         Else
             cmd.CommandText = "SELECT LASTCOST FROM VENDORPARTS WHERE PartId = " & PartID & " ORDER BY LASTDATE DESC LIMIT 1"
