@@ -68,7 +68,7 @@ namespace CALDERIX.Fishbowl.Client.Clients
                 IAID = IAKey,
                 IAName = IAName,
                 UserName = User,
-                UserPassword = password_pre_hashed ? Password : FishbowlPasswordUtil.Hash(Password) //<-- this is fine, as it's used if the ticket is invalidated, 
+                UserPassword = this.Password //<-- this is fine, as it's used if the ticket is invalidated, 
                                                                                                    //otherwise the last response generates a new key when sent in our next request.
             };
 
