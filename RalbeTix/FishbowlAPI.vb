@@ -332,6 +332,8 @@ Public Class FishbowlAPI
             Dim client As New CALDERIX.Fishbowl.Client.Clients.FishbowlJSONClient(server, port, "999", "PelleNia Integration", "Integration between Fishbowl and PelleNia")
             If client.Login(username, password, usePlainTextPassword) Then
                 If Not client.login_data.statusCode = "1000" Then
+                    client.Logout()
+                    client.Dispose()
                     Return False
                 End If
                 client.Logout()
@@ -366,6 +368,18 @@ Public Class FishbowlAPI
     Public Function OpenAPIConnection(ByRef errorMsg As String, Optional usePlainTextPassword As Boolean = False) As Boolean
         ' The API host is always the FirebirdServer setting and Port is the API port, even when
         ' MySQL is the database backend.
+        If m_Fishbowl IsNot Nothing Then
+            Try
+                m_Fishbowl.Logout()
+            Catch ex As Exception
+
+            End Try
+            Try
+                m_Fishbowl.Dispose()
+            Catch ex As Exception
+
+            End Try
+        End If
         m_Fishbowl = New CALDERIX.Fishbowl.Client.Clients.FishbowlJSONClient(m_FirebirdServer, m_Port, "999", "PelleNia Integration", "Integration between Fishbowl and PelleNia")
         Try
             Return m_Fishbowl.Login(Me.Username, Me.Password, usePlainTextPassword)
@@ -404,7 +418,7 @@ Public Class FishbowlAPI
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
                 ' The new order is identified by its customer PO. If several orders share it, the
                 ' highest id wins, and a null VendorPONum is searched as "".
-                command.CommandText = "SELECT * FROM SO WHERE VendorPO = @vendorPO order by id desc LIMIT 1 "
+                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM SO WHERE VendorPO = @vendorPO order by id desc", "SELECT * FROM SO WHERE VendorPO = @vendorPO order by id desc LIMIT 1 ")
                 Dim vendorPOParam As IDbDataParameter = command.CreateParameter()
                 vendorPOParam.ParameterName = "@vendorPO"
                 vendorPOParam.Value = If(salesOrder.Header.VendorPONum, "")
@@ -427,8 +441,8 @@ Public Class FishbowlAPI
                     Dim qsrq = New CALDERIX.Fishbowl.Client.Models.XML.QuickShipRqType() With {.SONumber = invoiceNumber}
                     m_Fishbowl.SendRequest(Of CALDERIX.Fishbowl.Client.Models.XML.QuickShipRqType)(qsrq)
                 End If
-            ElseIf ImportResp.statusMessage IsNot Nothing Then
-                msg = ImportResp.statusMessage
+            Else
+                msg = If(ImportResp.statusMessage, "Error importing sales order, status " & ImportResp.statusCode)
                 Return msg
             End If
         Catch ex As Exception
@@ -437,7 +451,7 @@ Public Class FishbowlAPI
             ' treats the import as done and reads back the IDs, but it never sends the quick ship.
             If ex.Message.Contains("Success!") Then
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-                command.CommandText = "SELECT * FROM SO WHERE VendorPO = @vendorPO order by id desc LIMIT 1 "
+                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM SO WHERE VendorPO = @vendorPO order by id desc", "SELECT * FROM SO WHERE VendorPO = @vendorPO order by id desc LIMIT 1 ")
                 Dim vendorPOParam As IDbDataParameter = command.CreateParameter()
                 vendorPOParam.ParameterName = "@vendorPO"
                 vendorPOParam.Value = If(salesOrder.Header.VendorPONum, "")
@@ -463,7 +477,7 @@ Public Class FishbowlAPI
             Dim ImportResp As CALDERIX.Fishbowl.Client.Models.JSON.Responses.ImportRs = m_Fishbowl.SendRequest(Of CALDERIX.Fishbowl.Client.Models.JSON.Responses.ImportRs)(customerImport)
             If ImportResp.statusCode.Equals("1000") Then
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-                command.CommandText = "SELECT * FROM Customer WHERE Name = @customerName ORDER BY ID DESC LIMIT 1"
+                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM Customer WHERE Name = @customerName ORDER BY ID DESC", "SELECT * FROM Customer WHERE Name = @customerName ORDER BY ID DESC LIMIT 1")
                 Dim nameParam As IDbDataParameter = command.CreateParameter()
                 nameParam.ParameterName = "@customerName"
                 nameParam.Value = If(customerName, "")
@@ -490,7 +504,7 @@ Public Class FishbowlAPI
             ' customer may exist despite the message.
             If ex.Message.Contains("Success!") OrElse ex.Message.Contains("Customer " & customerName & " not found") Then
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-                command.CommandText = "SELECT * FROM Customer WHERE Name = @customerName ORDER BY ID DESC LIMIT 1"
+                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM Customer WHERE Name = @customerName ORDER BY ID DESC", "SELECT * FROM Customer WHERE Name = @customerName ORDER BY ID DESC LIMIT 1")
                 Dim nameParam As IDbDataParameter = command.CreateParameter()
                 nameParam.ParameterName = "@customerName"
                 nameParam.Value = If(customerName, "")
