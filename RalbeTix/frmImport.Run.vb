@@ -130,9 +130,9 @@ Partial Public Class frmImport
 
                 Case RalbeTix.ProgressType.ProgressBarValue
 
-                    ' A value at or above Maximum is ignored rather than assigned. For example,
-                    ' with Maximum 100, a value of 100 leaves the bar where it was.
-                    If CDbl(DirectCast(e.UserState, ProgressUpdate).Value) < PB.Maximum Then
+                    ' A value above Maximum is ignored rather than assigned. For example,
+                    ' with Maximum 100, a value of 101 leaves the bar where it was.
+                    If CDbl(DirectCast(e.UserState, ProgressUpdate).Value) <= PB.Maximum Then
                         PB.Value = CInt(DirectCast(e.UserState, ProgressUpdate).Value)
                     End If
 
