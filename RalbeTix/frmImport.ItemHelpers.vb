@@ -71,7 +71,7 @@ Partial Public Class frmImport
         Dim cmd As IDbCommand = myFishbowlAPI.Connection.CreateCommand
         cmd.CommandText = "SELECT imageFull FROM image WHERE recordId = " & itemRemoteCode & " AND tableName = 'Product'"
         Dim dbreader As IDataReader = cmd.ExecuteReader
-        If dbreader.Read Then imageData = dbreader(0)
+        If dbreader.Read AndAlso Not IsDBNull(dbreader(0)) Then imageData = dbreader(0)
         dbreader.Close()
         dbreader.Dispose()
         cmd.Dispose()
@@ -79,7 +79,9 @@ Partial Public Class frmImport
         Try
             If imageData IsNot Nothing AndAlso imageData.Length > 0 Then
                 Dim ms As New IO.MemoryStream(Convert.FromBase64String(imageData))
-                Dim imageFromDB As Image = Image.FromStream(ms)
+                Dim streamImage As Image = Image.FromStream(ms)
+                Dim imageFromDB As Image = New Bitmap(streamImage)
+                streamImage.Dispose()
                 ms.Close()
                 Return imageFromDB
             Else
@@ -141,11 +143,11 @@ Partial Public Class frmImport
                     Next
                 End If
                 dbreader.Close()
-                dbreader.Dispose()
-                cmd.Dispose()
-                myFishbowlAPI.CloseConnection()
             End If
         End If
+        dbreader.Dispose()
+        cmd.Dispose()
+        myFishbowlAPI.CloseConnection()
     End Sub
 
     ''' <summary>
@@ -316,11 +318,11 @@ Partial Public Class frmImport
             cmd2.CommandText = "SELECT Count(*) FROM PricingRule WHERE PRODUCTINCLTYPEID = 3 AND PRODUCTINCLID = " & dbreader("ProductTreeID") & " AND ISActive = 1 AND PAApplies = 1"
             Dim iCount As Integer = cmd2.ExecuteScalar
             cmd2.Dispose()
+            myFishbowlAPI2.CloseConnection()
             If iCount > 0 Then
                 Group_ID_Checked = dbreader("ProductTreeID")
                 Exit While
             End If
-            myFishbowlAPI2.CloseConnection()
         End While
         dbreader.Close()
         cmd.Dispose()
