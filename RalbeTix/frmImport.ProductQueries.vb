@@ -23,74 +23,81 @@ Partial Public Class frmImport
         Dim sConnection As New MySqlConnection
         sConnection.ConnectionString = MyConnectionString
         sConnection.Open()
+        Try
 
-        Dim sCommand As String = "SELECT CustomFieldTypeID FROM CustomField WHERE ID = " & FishbowlCustomFieldID
-        Dim commTypeID As New MySqlCommand(sCommand, sConnection)
+            Dim sCommand As String = "SELECT CustomFieldTypeID FROM CustomField WHERE ID = " & FishbowlCustomFieldID
+            Dim commTypeID As New MySqlCommand(sCommand, sConnection)
 
-        Dim readerTypeID As MySqlDataReader = commTypeID.ExecuteReader
+            Dim readerTypeID As MySqlDataReader = commTypeID.ExecuteReader
 
-        Dim customFieldTypeID As Integer = 0
-        If readerTypeID.Read Then
-            customFieldTypeID = readerTypeID(0)
-        End If
-        readerTypeID.Close()
-        commTypeID.Dispose()
-
-        If customFieldTypeID <> 0 Then
-            Dim tableID As Integer = 0
-            commTypeID.CommandText = "SELECT TABLEID FROM CustomFieldType WHERE ID = " & customFieldTypeID
-            readerTypeID = commTypeID.ExecuteReader
+            Dim customFieldTypeID As Integer = 0
             If readerTypeID.Read Then
-                tableID = readerTypeID(0)
+                customFieldTypeID = readerTypeID(0)
             End If
             readerTypeID.Close()
             commTypeID.Dispose()
 
-            If tableID <> 0 Then
-                Dim tableName As String = ""
-                commTypeID.CommandText = "SELECT TABLEREFNAME FROM TABLEREFERENCE WHERE TABLEID = " & tableID
+            If customFieldTypeID <> 0 Then
+                Dim tableID As Integer = 0
+                commTypeID.CommandText = "SELECT TABLEID FROM CustomFieldType WHERE ID = " & customFieldTypeID
                 readerTypeID = commTypeID.ExecuteReader
                 If readerTypeID.Read Then
-                    tableName = readerTypeID(0)
+                    tableID = readerTypeID(0)
                 End If
                 readerTypeID.Close()
                 commTypeID.Dispose()
 
-                ' The table name comes from TABLEREFERENCE and is joined into the SQL text. It
-                ' cannot be bound as a parameter.
-                commTypeID.CommandText = "SELECT INFO FROM " & tableName & " WHERE CustomFieldID = " & FishbowlCustomFieldID & " AND RecordID = " & FishbowlItemID
+                If tableID <> 0 Then
+                    Dim tableName As String = ""
+                    commTypeID.CommandText = "SELECT TABLEREFNAME FROM TABLEREFERENCE WHERE TABLEID = " & tableID
+                    readerTypeID = commTypeID.ExecuteReader
+                    If readerTypeID.Read Then
+                        tableName = readerTypeID(0)
+                    End If
+                    readerTypeID.Close()
+                    commTypeID.Dispose()
 
-                readerTypeID = commTypeID.ExecuteReader
-                If readerTypeID.Read Then
+                    ' The table name comes from TABLEREFERENCE and is joined into the SQL text. It
+                    ' cannot be bound as a parameter.
+                    If tableName <> "" Then
+                        commTypeID.CommandText = "SELECT INFO FROM " & tableName & " WHERE CustomFieldID = " & FishbowlCustomFieldID & " AND RecordID = " & FishbowlItemID
 
-                    ' The property name must match PelleNiaCustomFieldName exactly. With no match,
-                    ' nothing is set.
-                    Dim itemProps = Item.GetType().GetProperties()
-                    For i = 0 To itemProps.Length - 1
-                        If itemProps(i).Name = PelleNiaCustomFieldName Then
-                            ' Properties whose name contains "Custom_List" take a ws.Data_List
-                            ' wrapping the text. All other properties receive the raw database
-                            ' value.
-                            If PelleNiaCustomFieldName.Contains("Custom_List") Then
-                                Dim dlItem As New ws.Data_List
-                                dlItem.Text = readerTypeID(0)
-                                itemProps(i).SetValue(Item, dlItem)
-                            Else
-                                itemProps(i).SetValue(Item, readerTypeID(0))
-                            End If
-                            Exit For
+                        readerTypeID = commTypeID.ExecuteReader
+                        If readerTypeID.Read Then
+
+                            ' The property name must match PelleNiaCustomFieldName exactly. With no match,
+                            ' nothing is set.
+                            Dim itemProps = Item.GetType().GetProperties()
+                            For i = 0 To itemProps.Length - 1
+                                If itemProps(i).Name = PelleNiaCustomFieldName Then
+                                    ' Properties whose name contains "Custom_List" take a ws.Data_List
+                                    ' wrapping the text. All other properties receive the raw database
+                                    ' value.
+                                    If PelleNiaCustomFieldName.Contains("Custom_List") Then
+                                        Dim dlItem As New ws.Data_List
+                                        dlItem.Text = readerTypeID(0)
+                                        itemProps(i).SetValue(Item, dlItem)
+                                    Else
+                                        itemProps(i).SetValue(Item, readerTypeID(0))
+                                    End If
+                                    Exit For
+                                End If
+                            Next
                         End If
-                    Next
+
+                        readerTypeID.Close()
+                        readerTypeID.Dispose()
+                    End If
+                    commTypeID.Dispose()
+
+                    sConnection.Close()
+
                 End If
-
-                readerTypeID.Close()
-                readerTypeID.Dispose()
-                commTypeID.Dispose()
-
-                sConnection.Close()
-
             End If
-        End If
+
+        Finally
+            sConnection.Close()
+        End Try
 
     End Sub
 
@@ -153,12 +160,12 @@ Partial Public Class frmImport
                                              COALESCE(QtyInventoryTotals.qtyOnhand, 0) -
                                              COALESCE(QtyInventoryTotals.qtyNotAvailable, 0) +
                                              COALESCE(QtyInventoryTotals.qtyDropShip, 0) -
-                                             COALESCE(QtyInventoryTotals.qtyAllocated, 0),0) * (multiplier.multiply / multiplier.factor)
+                                             COALESCE(QtyInventoryTotals.qtyAllocated, 0),0) * COALESCE(multiplier.multiply / multiplier.factor, 0)
                                           End As available,
                                           Case when (part.uomid = product.uomid) then
                                             COALESCE(QtyInventoryTotals.qtyOnhand, 0)
                                           Else
-                                             COALESCE(QtyInventoryTotals.qtyOnhand, 0) * (multiplier.multiply / multiplier.factor)
+                                             COALESCE(QtyInventoryTotals.qtyOnhand, 0) * COALESCE(multiplier.multiply / multiplier.factor, 0)
                                           End As onhand
                                          From product
                                         Join part On part.id = product.partid
@@ -209,6 +216,8 @@ Partial Public Class frmImport
         Catch ex As Exception
             MyWebService.PelleNia.InsertLog("Error - GetProductsInFishbowlLocations", ex.Message & " || " & ex.StackTrace & " ||| Query: " & sCommand, My.Computer.Name, MyWebService.UserID)
             MyWebService.Reload()
+        Finally
+            oMyCon.Close()
         End Try
 
         Return ProductInLocationDictionary
@@ -472,8 +481,12 @@ Partial Public Class frmImport
                         Dim recId As Object = oFbReaderProduct(1)
                         If Not s64Image Is Nothing AndAlso s64Image.Length > 0 Then
                             Dim b() As Byte = System.Convert.FromBase64String(s64Image)
-                            Dim ms As New IO.MemoryStream(b)
-                            _Image = Image.FromStream(ms)
+                            If _Image IsNot Nothing Then _Image.Dispose() : _Image = Nothing
+                            Using ms As New IO.MemoryStream(b)
+                                Using decoded As Image = Image.FromStream(ms)
+                                    _Image = New Bitmap(decoded)
+                                End Using
+                            End Using
                         End If
                     Loop
                 End If
@@ -559,6 +572,12 @@ Partial Public Class frmImport
                 ' code, and the loop continues with the next product.
                 MyWebService.PelleNia.InsertLog("Upload Item Images", "Error uploading item image for product remote code " & PelleNiaItem.ProductRemoteCode & " | " & ex.Message & " | " & ex.StackTrace, My.Computer.Name, MyWebService.UserID)
                 Continue For
+            Finally
+                oMyCon.Close()
+                If _Image IsNot Nothing Then
+                    _Image.Dispose()
+                    _Image = Nothing
+                End If
             End Try
         Next
 
