@@ -49,6 +49,7 @@ Partial Public Class frmImport
                         Left join producttotree on producttotree.id = (select id from producttotree where productId = product.id order by id limit 1)
                         left join producttree on producttree.id = producttotree.productTreeId
                         where product.kitFlag = 0
+                        order by product.id
                         LIMIT {Offset}, {Limit}"
 
         Try
@@ -64,7 +65,7 @@ Partial Public Class frmImport
                 x.ProductNumber = reader(1)
                 x.Description = reader(2)
                 x.Details = reader(3)
-                x.AlertNote = reader(4)
+                x.AlertNote = reader(4).ToString()
                 x.UoMCode = reader(5)
                 x.TaxId = CInt(reader(6))
                 x.ProductPrice = CDec(reader(7))
@@ -72,11 +73,11 @@ Partial Public Class frmImport
                 x.Length = CDbl(reader(9))
                 x.Width = CDbl(reader(10))
                 x.Height = CDbl(reader(11))
-                x.SizeUom = reader(12)
+                x.SizeUom = reader(12).ToString()
                 x.Weight = CDbl(reader(13))
-                x.WeightUom = reader(14)
+                x.WeightUom = reader(14).ToString()
                 x.ProductStatus = reader(15)
-                x.Barcode = reader(16)
+                x.Barcode = reader(16).ToString()
                 x.CustomFields = reader(17)
 
                 ProductInformation.Add(x.ProductId, x)
@@ -115,6 +116,7 @@ Partial Public Class frmImport
         Catch ex As Exception
             ' Any failure above is logged and the web service reloaded. The function then returns
             ' normally, without reporting progress.
+            MyConnection.Close()
             MyWebService.PelleNia.InsertLog("Error - Insert/Update ProductInfo", ex.Message & " || " & ex.StackTrace, My.Computer.Name, MyWebService.UserID)
             MyWebService.Reload()
         End Try
@@ -158,6 +160,7 @@ Partial Public Class frmImport
 
             Return AverageCosts
         Catch ex As Exception
+            MyConnection.Close()
             MyWebService.PelleNia.InsertLog("Error - GetProductAverageCost", ex.Message & " || " & ex.StackTrace, My.Computer.Name, MyWebService.UserID)
             MyWebService.Reload()
             Return AverageCosts
@@ -201,6 +204,7 @@ Partial Public Class frmImport
 
             Return VendorCosts
         Catch ex As Exception
+            MyConnection.Close()
             MyWebService.PelleNia.InsertLog("Error - GetProductVendorCost", ex.Message & " || " & ex.StackTrace, My.Computer.Name, MyWebService.UserID)
             MyWebService.Reload()
             Return VendorCosts
