@@ -297,6 +297,7 @@ Partial Public Class frmImport
         If My.Settings.WebServiceUsername.Length = 0 Or My.Settings.WebServicePassword.Length = 0 Or My.Settings.FishbowlServer.Length = 0 Then
             Dim f As New frmSetupWizard
             If f.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+                f.Dispose()
                 BailOut = True
                 Return
             End If
@@ -393,6 +394,7 @@ Partial Public Class frmImport
         NotifyIcon1.Visible = False
         Dim a As New frmSettings
         a.ShowDialog(Me)
+        a.Dispose()
         NotifyIcon1.Visible = True
         isRunning = False
         ' The dialog may have changed ScheduleEnabled, so the timer is set again from the saved
