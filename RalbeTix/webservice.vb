@@ -24,6 +24,7 @@ Public Class WebService
         m_CompanyID = CompanyID
         m_UserID = UserID
         m_PasswordHash = PasswordHash
+        Reload()
     End Sub
     ''' <summary>
     ''' A zero result from either check clears the credentials instead of throwing.
