@@ -100,6 +100,37 @@ Public Class RunTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' On the Firebird database the imported order and customer are read back with its own row limit.
+    ''' The API stand-in imports into MariaDB; the Firebird seed holds the same order and customer.
+    ''' </summary>
+    <Fact>
+    Public Sub OnFirebirdTheImportedOrderAndCustomerAreReadBack()
+        UseWorkingSettings()
+        Settings.MySQLServer = ""
+        Settings.FishbowlDatabase = FirebirdDatabase
+        MyFishbowl.LoadAllCredentialsFromSettings()
+        Assert.True(MyFishbowl.OpenAPIConnection(""))
+        Assert.True(MyFishbowl.OpenConnection())
+        Try
+            Dim so As New CALDERIX.Fishbowl.Client.Import.Sales.SalesOrderSingleCurrency
+            so.Header.CustomerName = "Acme Cafe Pty Ltd"
+            so.Header.VendorPONum = "PN-5001"
+            so.Detail.Add(New CALDERIX.Fishbowl.Client.Import.Sales.SalesOrderItem With {.SOItemTypeID = "10", .ProductNumber = "CUP90", .ProductQuantity = "1", .UOM = "ea", .ProductPrice = "4.95"})
+            Dim soID As Integer = 0
+            Dim soNum As String = ""
+            Assert.Equal("", MyFishbowl.InsertOrder(so, False, soID, soNum))
+            Assert.Equal({"1", "10001"}, {CStr(soID), soNum})
+
+            Dim customerID As Integer = 0
+            Dim customer As New CALDERIX.Fishbowl.Client.Import.Sales.CustomerImport With {.Name = "Outback Outfitters"}
+            Assert.Equal("", MyFishbowl.InsertCustomer(customer.Name, customer.ToImport(), customerID))
+            Assert.Equal(3, customerID)
+        Finally
+            MyFishbowl.CloseConnection()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UploadInvoicesSendsPostedOrdersAfterTheDateOnce()
         Dim main = StartProgram()
@@ -239,6 +270,7 @@ Public Class RunTests
             Dim warehouse = MyWebService.PelleNia.GetItemLocationByRemote_Code("1").ID
             Dim showroom = MyWebService.PelleNia.GetItemLocationByRemote_Code("2").ID
             Dim item = Function(product As String, location As Integer) MyWebService.PelleNia.GetItemByRemote_CodeAndItemLocationID(product, location)
+            Query(main, "UPDATE product SET sizeUomId = NULL, weightUomId = NULL WHERE id = 2")
             RunStep(main, "UploadItemCategories")
             RunStep(main, "GetProducts")
 
@@ -255,6 +287,7 @@ Public Class RunTests
             Assert.Null(item("6", warehouse))
 
             Dim beans = item("2", warehouse)
+            Assert.Equal("House Blend Coffee Beans", beans.Name)
             Dim started = Now.ToUniversalTime().AddSeconds(-1)
             Query(main, "UPDATE product SET price = 5.25 WHERE id = 1")
             Query(main, "UPDATE qtyinventorytotals SET qtyOnHand = 110 WHERE partId = 1 AND locationGroupId = 1")
