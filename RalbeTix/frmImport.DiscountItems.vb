@@ -34,7 +34,7 @@ Partial Public Class frmImport
         discountItem.ItemID = itemID
         discountItem.Max_Quantity = 0
         discountItem.Quantity = 0
-        discountItem.Status = 0
+        discountItem.Status = ws.Status.Active
         discountItem.Use_Related_Items = True
 
         ' Only an ID of 0 counts as new. DiscountItems must not be Nothing, and a repeated call

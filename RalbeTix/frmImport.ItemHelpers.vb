@@ -224,7 +224,7 @@ Partial Public Class frmImport
                 pelleNiaTaxCode = New ws.TaxCode
                 pelleNiaTaxCode.Name = fishbowlTaxRate.Name
                 pelleNiaTaxCode.Percentage = fishbowlTaxRate.Percentage
-                pelleNiaTaxCode.Status = 0
+                pelleNiaTaxCode.Status = ws.Status.Active
                 pelleNiaTaxCode.Modified = Now.ToUniversalTime
                 pelleNiaTaxCode.Remote_Code = fishbowlTaxRate.Remote_Code
                 pelleNiaTaxCode.ID = MyWebService.PelleNia.InsertTaxCode(pelleNiaTaxCode)

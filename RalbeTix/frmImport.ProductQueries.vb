@@ -231,15 +231,15 @@ Partial Public Class frmImport
     Public Sub DeleteItemInRemovedLocations()
         Dim ItemLocations = MyWebService.PelleNia.GetItemLocations()
 
-        Dim deletedLocations = ItemLocations.Where(Function(l) l.Status = 1).ToList()
+        Dim deletedLocations = ItemLocations.Where(Function(l) l.Status = ws.Status.Inactive).ToList()
 
         For Each location As ws.ItemLocation In deletedLocations
             Dim PelleNiaLocationId = location.ID
             'could probably get the items in each location individually, but this seems easier so that duplicate products can appear in other locations.
-            Dim ItemsInLocation As List(Of ws.Item) = MyWebService.PelleNia.GetItems().Where(Function(i) i.ItemLocationID = PelleNiaLocationId And i.Status = 0).ToList()
+            Dim ItemsInLocation As List(Of ws.Item) = MyWebService.PelleNia.GetItems().Where(Function(i) i.ItemLocationID = PelleNiaLocationId And i.Status = ws.Status.Active).ToList()
             If ItemsInLocation.Count > 0 Then
                 For Each item In ItemsInLocation
-                    item.Status = 1
+                    item.Status = ws.Status.Inactive
                     item.Modified = DateTime.UtcNow()
                     item.ModifiedUserID = MyWebService.UserID
                     ' The update is started without waiting for it, and the service is reloaded
@@ -517,7 +517,7 @@ Partial Public Class frmImport
                     newItemImage = New ws.ItemImage()
                     newItemImage.ItemID = PelleNiaItem.PelleNiaProductId
                     newItemImage.CompanyID = MyWebService.CompanyID
-                    newItemImage.Status = 0
+                    newItemImage.Status = ws.Status.Active
                 Else
                     'if we are updating an existing product's image, and we don't have the pellenia ID set, set it here. 
                     newItemImage = existingItemImage

@@ -58,7 +58,7 @@ Partial Public Class frmImport
         email.From_JSUserID = MyWebService.UserID
         email.Body = body
         email.Name = "PelleNia Integration"
-        email.Status = 0
+        email.Status = ws.Status.Active
         email.Subject = subject
         email.To_Email_Address = My.Settings.EmailAddress
         email.Modified = Now.ToUniversalTime

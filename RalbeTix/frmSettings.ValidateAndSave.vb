@@ -23,7 +23,7 @@ Partial Public Class frmSettings
 
                     ' Only an item with Status 0 is accepted. Any other status is reported the
                     ' same way as a missing item.
-                    If objItem Is Nothing OrElse objItem.Status <> 0 Then
+                    If objItem Is Nothing OrElse objItem.Status <> ws.Status.Active Then
                         MsgBox("The Item ID specified for including on all sales added to Fishbowl, does not exist.", MsgBoxStyle.Exclamation, "PelleNia")
                         Return False
                     Else
@@ -110,16 +110,16 @@ Partial Public Class frmSettings
 
                         newLocation.Name = lItem.Text
                         newLocation.Remote_Code = lItem.Text2
-                        newLocation.Status = 0
+                        newLocation.Status = ws.Status.Active
 
                         lItem.ID = MyWebService.PelleNia.InsertItemLocation(newLocation)
                     Else
                         Dim existingLocation As ws.ItemLocation = allLocations.Where(Function(itm) itm.ID = lItem.ID).FirstOrDefault
 
                         If existingLocation IsNot Nothing Then
-                            If existingLocation.Status = 1 Then
+                            If existingLocation.Status = ws.Status.Inactive Then
                                 ' Re-enable
-                                existingLocation.Status = 0
+                                existingLocation.Status = ws.Status.Active
                                 MyWebService.PelleNia.UpdateItemLocation(existingLocation)
                             End If
                         End If
@@ -132,8 +132,8 @@ Partial Public Class frmSettings
                         Dim existingLocation As ws.ItemLocation = allLocations.Where(Function(itm) itm.ID = lItem.ID).FirstOrDefault
 
                         If existingLocation IsNot Nothing Then
-                            If existingLocation.Status = 0 Then
-                                existingLocation.Status = 1
+                            If existingLocation.Status = ws.Status.Active Then
+                                existingLocation.Status = ws.Status.Inactive
                                 MyWebService.PelleNia.UpdateItemLocation(existingLocation)
                             End If
                         End If
