@@ -331,13 +331,11 @@ Public Class FishbowlAPI
         Try
             Dim client As New CALDERIX.Fishbowl.Client.Clients.FishbowlJSONClient(server, port, "999", "PelleNia Integration", "Integration between Fishbowl and PelleNia")
             If client.Login(username, password, usePlainTextPassword) Then
-                If Not client.login_data.statusCode = "1000" Then
-                    client.Logout()
-                    client.Dispose()
-                    Return False
-                End If
                 client.Logout()
                 client.Dispose()
+                If Not client.login_data.statusCode = "1000" Then
+                    Return False
+                End If
             Else
                 Return False
             End If
@@ -368,12 +366,8 @@ Public Class FishbowlAPI
     Public Function OpenAPIConnection(ByRef errorMsg As String, Optional usePlainTextPassword As Boolean = False) As Boolean
         ' The API host is always the FirebirdServer setting and Port is the API port, even when
         ' MySQL is the database backend.
+        ' Disposing the previous client logs its session out.
         If m_Fishbowl IsNot Nothing Then
-            Try
-                m_Fishbowl.Logout()
-            Catch ex As Exception
-
-            End Try
             Try
                 m_Fishbowl.Dispose()
             Catch ex As Exception
@@ -406,6 +400,15 @@ Public Class FishbowlAPI
     End Function
 
     ''' <summary>
+    ''' "SELECT * " and rest, limited to the first row in the dialect of MyFishbowl's database:
+    ''' FIRST 1 on Firebird, LIMIT 1 on MySQL.
+    ''' </summary>
+    Private Function SelectFirstRow(ByVal rest As String) As String
+        If MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird Then Return "SELECT FIRST 1 * " & rest
+        Return "SELECT * " & rest & " LIMIT 1"
+    End Function
+
+    ''' <summary>
     ''' Returns "" on success or the error text, and fills the order ID and number from the SO table
     ''' after Fishbowl accepts the import.
     ''' </summary>
@@ -418,7 +421,7 @@ Public Class FishbowlAPI
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
                 ' The new order is identified by its customer PO. If several orders share it, the
                 ' highest id wins, and a null VendorPONum is searched as "".
-                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM SO WHERE VendorPO = @vendorPO order by id desc", "SELECT * FROM SO WHERE VendorPO = @vendorPO order by id desc LIMIT 1 ")
+                command.CommandText = SelectFirstRow("FROM SO WHERE VendorPO = @vendorPO order by id desc")
                 Dim vendorPOParam As IDbDataParameter = command.CreateParameter()
                 vendorPOParam.ParameterName = "@vendorPO"
                 vendorPOParam.Value = If(salesOrder.Header.VendorPONum, "")
@@ -451,7 +454,7 @@ Public Class FishbowlAPI
             ' treats the import as done and reads back the IDs, but it never sends the quick ship.
             If ex.Message.Contains("Success!") Then
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM SO WHERE VendorPO = @vendorPO order by id desc", "SELECT * FROM SO WHERE VendorPO = @vendorPO order by id desc LIMIT 1 ")
+                command.CommandText = SelectFirstRow("FROM SO WHERE VendorPO = @vendorPO order by id desc")
                 Dim vendorPOParam As IDbDataParameter = command.CreateParameter()
                 vendorPOParam.ParameterName = "@vendorPO"
                 vendorPOParam.Value = If(salesOrder.Header.VendorPONum, "")
@@ -477,7 +480,7 @@ Public Class FishbowlAPI
             Dim ImportResp As CALDERIX.Fishbowl.Client.Models.JSON.Responses.ImportRs = m_Fishbowl.SendRequest(Of CALDERIX.Fishbowl.Client.Models.JSON.Responses.ImportRs)(customerImport)
             If ImportResp.statusCode.Equals("1000") Then
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM Customer WHERE Name = @customerName ORDER BY ID DESC", "SELECT * FROM Customer WHERE Name = @customerName ORDER BY ID DESC LIMIT 1")
+                command.CommandText = SelectFirstRow("FROM Customer WHERE Name = @customerName ORDER BY ID DESC")
                 Dim nameParam As IDbDataParameter = command.CreateParameter()
                 nameParam.ParameterName = "@customerName"
                 nameParam.Value = If(customerName, "")
@@ -504,7 +507,7 @@ Public Class FishbowlAPI
             ' customer may exist despite the message.
             If ex.Message.Contains("Success!") OrElse ex.Message.Contains("Customer " & customerName & " not found") Then
                 Dim command As IDbCommand = MyFishbowl.Connection.CreateCommand()
-                command.CommandText = If(MyFishbowl.FishbowlConnectionType = FishbowlConnection.Firebird, "SELECT FIRST 1 * FROM Customer WHERE Name = @customerName ORDER BY ID DESC", "SELECT * FROM Customer WHERE Name = @customerName ORDER BY ID DESC LIMIT 1")
+                command.CommandText = SelectFirstRow("FROM Customer WHERE Name = @customerName ORDER BY ID DESC")
                 Dim nameParam As IDbDataParameter = command.CreateParameter()
                 nameParam.ParameterName = "@customerName"
                 nameParam.Value = If(customerName, "")

@@ -295,13 +295,12 @@ Partial Public Class frmImport
         ' If any one of the three settings is empty, the setup wizard opens, and cancelling it
         ' ends start-up.
         If My.Settings.WebServiceUsername.Length = 0 Or My.Settings.WebServicePassword.Length = 0 Or My.Settings.FishbowlServer.Length = 0 Then
-            Dim f As New frmSetupWizard
-            If f.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
-                f.Dispose()
-                BailOut = True
-                Return
-            End If
-            f.Dispose()
+            Using f As New frmSetupWizard
+                If f.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+                    BailOut = True
+                    Return
+                End If
+            End Using
         End If
 
         'initialise the token
