@@ -93,7 +93,7 @@ Partial Public Class frmImport
             JCustomerImport.Group = JCustomer.Discount_Group
         End If
 
-        If My.Settings.CustomerCustomFieldMapping IsNot Nothing Then
+        If My.Settings.CustomerCustomFieldMapping IsNot Nothing AndAlso My.Settings.CustomerCustomFieldMapping.Count > 0 Then
             JCustomerImport.CustomFields = createCustomFieldInfoForImport(JCustomer)
         End If
 
@@ -290,8 +290,8 @@ Partial Public Class frmImport
 
         Dim mySQLconnection = New MySqlConnection(MyConnectionString)
         Dim cmd As MySqlCommand = New MySqlCommand(sqlStr, mySQLconnection)
-        ' If the query fails, only the entries read before the error are returned, so callers may
-        ' get an empty dictionary.
+        ' If the query fails, the error goes on to the caller, so nothing is exported without its
+        ' custom fields.
         Try
             Dim reader As MySqlDataReader
             mySQLconnection.Open()
@@ -308,6 +308,8 @@ Partial Public Class frmImport
             mySQLconnection.Close()
 
         Catch ex As Exception
+            mySQLconnection.Close()
+            Throw
         End Try
 
         Return CustomFieldInfo

@@ -117,7 +117,7 @@ Partial Public Class frmImport
             Case 3
                 header.Email = order.Customer_Delivery_Email
         End Select
-        If My.Settings.SalesCustomFieldMapping IsNot Nothing Then
+        If My.Settings.SalesCustomFieldMapping IsNot Nothing AndAlso My.Settings.SalesCustomFieldMapping.Count > 0 Then
             header.CustomFields = createCustomFieldInfoForImport(order)
         End If
 

@@ -50,6 +50,10 @@ Public Class SettingsDialogTests
             Assert.Equal({"", "PelleNia Job No"}, offered)
             Assert.Equal({"7,12"}, Settings.SalesCustomFieldMapping.Cast(Of String)().ToArray())
             Assert.Equal("Leave at the gate", SalesCustomFields(main)("PelleNia Job No"))
+            ' An unreachable database fails the reader rather than leave the sale's fields out.
+            Settings.MySQLPort = 1
+            Assert.Throws(Of Reflection.TargetInvocationException)(Function() SalesCustomFields(main))
+            Settings.MySQLPort = 33061
             Settings.Save()
 
             dialog.btnSalesClrCustomFields.PerformClick()
