@@ -93,6 +93,13 @@ Partial Public Class frmSettings
                 Return False
             End If
 
+            ' Both sale statuses must be chosen. FillJobStatusIDs selects none when the service has
+            ' no status named Open or Closed and the saved IDs are not in its list.
+            If cmbGetStatusID.SelectedItem Is Nothing OrElse cmbSetStatusID.SelectedItem Is Nothing Then
+                MsgBox("You must choose the status of sales to import and the status to set them to before you can save your settings.", MsgBoxStyle.Critical, "PelleNia")
+                Return False
+            End If
+
             ' Locations are read once here. The loop's lookups use this list even though Reload
             ' runs after every entry. Any service writes happen only after every check above has
             ' passed.
@@ -252,9 +259,8 @@ Partial Public Class frmSettings
             My.Settings.EmailAddress = txtEmail.Text
             My.Settings.FishbowlUser = txtFishbowlUser.Text
             My.Settings.FishbowlPass = encryptString(txtFishbowlPass.Text)
-            ' Both status combos must have a selected item here. With no selection the cast gives
-            ' Nothing and reading ID throws. FillJobStatusIDs fills and selects them after a
-            ' successful login test.
+            ' Both status combos have a selected item here: the check before the service writes
+            ' above makes sure of it.
             My.Settings.Get_JobStatusID = DirectCast(cmbGetStatusID.SelectedItem, ClListItem).ID
             My.Settings.Set_JobStatusID = DirectCast(cmbSetStatusID.SelectedItem, ClListItem).ID
 

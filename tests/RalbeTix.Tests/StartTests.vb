@@ -93,6 +93,12 @@ Public Class StartTests
                 dialog.lbLocations.SetItemChecked(i, True)
             Next
             Dim saves As Boolean
+            Dim chosen = dialog.cmbGetStatusID.SelectedIndex
+            dialog.cmbGetStatusID.SelectedIndex = -1
+            Assert.Equal({"You must choose the status of sales to import and the status to set them to before you can save your settings."},
+                         ClosingDialogs(Sub() saves = dialog.ValidateAndSave()))
+            Assert.False(saves)
+            dialog.cmbGetStatusID.SelectedIndex = chosen
             Assert.Empty(ClosingDialogs(Sub() saves = dialog.ValidateAndSave()))
             Assert.True(saves)
         End Using
