@@ -70,8 +70,7 @@ Partial Public Class frmImport
     Private Function ExportNewCustomer(ByRef JCustomer As ws.Customer, JSale As ws.Order) As String
         Dim JCustomerImport As New CALDERIX.Fishbowl.Client.Import.Sales.CustomerImport
         'Replace commas,
-        Replace(JCustomer.Name, ",", " ")
-        Dim CustomerName As String = JCustomer.Name.Replace("’", "'")
+        Dim CustomerName As String = Replace(JCustomer.Name, ",", " ").Replace("’", "'")
         JCustomerImport.Name = CustomerName
         JCustomerImport.Active = True
         JCustomerImport.AddressName = CustomerName

@@ -68,7 +68,7 @@ Public Class RunTests
         Settings.PelleNiaPrefix = "PN"
         Settings.IncludeJobComments = True
         Try
-            Dim name = "Corner Kiosk " & Now.Ticks
+            Dim name = "Corner Kiosk, Perth " & Now.Ticks
             Dim newCustomer = MyWebService.PelleNia.InsertCustomer(New ws.Customer With {.Name = name, .Address_Line_1 = "3 Side St", .Suburb = "Perth", .Status = 0})
             Dim known = MyWebService.PelleNia.GetCustomerByRemote_Code("1")
             Dim sale = NewSale(newCustomer, "CUP90", 3, 4.95D)
@@ -80,7 +80,7 @@ Public Class RunTests
             WaitForRun(main)
 
             Dim customerCode = MyWebService.PelleNia.GetCustomerByID(newCustomer).Remote_Code
-            Assert.Equal({CObj(name)}, Query(main, "SELECT name FROM customer WHERE id = @p0", customerCode).Single())
+            Assert.Equal({CObj(name.Replace(",", " "))}, Query(main, "SELECT name FROM customer WHERE id = @p0", customerCode).Single())
             For Each imported In {sale, later}
                 Dim order = MyWebService.PelleNia.GetOrderByID(imported.ID)
                 Assert.Equal(3, order.JobStatusID)
